@@ -1,0 +1,2 @@
+Partial Class DaltaTiaDataSet_MASTER
+End Class
