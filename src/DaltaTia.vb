@@ -1422,14 +1422,14 @@ Module DaltaTia
     ''' Same as GetReader, but typed to OleDbDataReader. The string must be an OLE DB connection
     ''' string.
     ''' </summary>
-    Public Function GetReaderOleDb(ByVal p_ConnStr As String, ByVal p_Sql As String) As System.Data.OleDb.OleDbDataReader
-        Dim q_cn As System.Data.OleDb.OleDbConnection
-        Dim q_cm As System.Data.OleDb.OleDbCommand
-        q_cn = New System.Data.OleDb.OleDbConnection(p_ConnStr)
-        q_cm = New System.Data.OleDb.OleDbCommand(p_Sql)
+    Public Function GetReaderOleDb(ByVal p_ConnStr As String, ByVal p_Sql As String) As OleDb.OleDbDataReader
+        Dim q_cn As OleDb.OleDbConnection
+        Dim q_cm As OleDb.OleDbCommand
+        q_cn = New OleDb.OleDbConnection(p_ConnStr)
+        q_cm = New OleDb.OleDbCommand(p_Sql)
         q_cn.Open()
 
-        Dim q_cmd As System.Data.OleDb.OleDbCommand = q_cm
+        Dim q_cmd As OleDb.OleDbCommand = q_cm
         With q_cmd
             .CommandText = p_Sql
             .Connection = q_cn

@@ -52,4 +52,11 @@ Class clsDetectMDAC
             End If
         End If
     End Sub
+
+    ''' <summary>
+    ''' The version that the ADO connection object reports, such as "2.8".
+    ''' </summary>
+    Private Shared Function ADOVersion(ByVal cnn As Object) As String
+        Return cnn.Version
+    End Function
 End Class
