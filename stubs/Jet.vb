@@ -212,7 +212,8 @@ Namespace Jet
         Public Shared Function ToSqlite(ByVal sql As String) As String
             If sql Is Nothing Then Return Nothing
             Dim s As String = Regex.Replace(sql, "\bDELETE\s+\*\s+FROM\b", "DELETE FROM", RegexOptions.IgnoreCase)
-            s = Regex.Replace(s, "\bRnd\s*\([^)]*\)", "random()", RegexOptions.IgnoreCase)
+            ' Rnd(...) with nested parentheses, e.g. Rnd(-10000000*TimeValue(Now())*[Qq_QuestCode]).
+            s = Regex.Replace(s, "\bRnd\s*\((?>[^()]+|\((?<d>)|\)(?<-d>))*(?(d)(?!))\)", "random()", RegexOptions.IgnoreCase)
             Dim top As Match = Regex.Match(s, "^(\s*SELECT\s+(?:DISTINCT\s+)?)TOP\s+(\d+)\s+", RegexOptions.IgnoreCase)
             If top.Success Then
                 s = top.Groups(1).Value & s.Substring(top.Length).TrimEnd(" "c, ";"c) & " LIMIT " & top.Groups(2).Value
