@@ -28,7 +28,7 @@ Namespace Jet
             Set(ByVal value As String)
                 m_ConnectionString = value
                 Dim m As Match = Regex.Match(value, "Data Source\s*=\s*([^;]*)", RegexOptions.IgnoreCase)
-                Inner.ConnectionString = "Data Source=" & m.Groups(1).Value.Trim().Replace("\", "/") & ";Version=3;FailIfMissing=True;Default Timeout=10"
+                Inner.ConnectionString = "Data Source=" & m.Groups(1).Value.Trim().Replace("\", "/") & ";Version=3;FailIfMissing=True;Default Timeout=10;Journal Mode=Wal"
             End Set
         End Property
 

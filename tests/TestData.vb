@@ -1,0 +1,64 @@
+''' <summary>
+''' Lays out a fresh data folder from install/ for a test and points the program's globals at it,
+''' as frmUsers does when it starts and opens an exam.
+''' </summary>
+Friend Module TestData
+    Friend ReadOnly RepoRoot As String = FindRoot()
+
+    Private Function FindRoot() As String
+        Dim dir As New DirectoryInfo(AppDomain.CurrentDomain.BaseDirectory)
+        Do Until File.Exists(Path.Combine(dir.FullName, "install/setup.sh"))
+            dir = dir.Parent
+        Loop
+        Return dir.FullName
+    End Function
+
+    ''' <summary>
+    ''' A new data folder with the empty user database and both sample exams.
+    ''' </summary>
+    Friend Function NewDataFolder() As String
+        Dim dest As String = Path.Combine(Path.GetTempPath(), "aldalin-" & Guid.NewGuid().ToString("N"))
+        Dim p As Process = Process.Start(New ProcessStartInfo("sh", """" & RepoRoot & "/install/setup.sh"" """ & dest & """") With {.UseShellExecute = False})
+        p.WaitForExit()
+        Assert.Equal(0, p.ExitCode)
+        DaltaTia.APP_DATA_PATH = dest
+        DaltaTia.APP_DALTATIA_STRING = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & dest & "\EngineFiles\DaltaTia.qzr;User ID =Admin;"
+        Return dest
+    End Function
+
+    ''' <summary>
+    ''' A new data folder with one user, user 1, whose exam is open (SAMPLE101 unless named).
+    ''' </summary>
+    Friend Function OpenExam(Optional ByVal exam As String = "SAMPLE101") As String
+        Dim dest As String = NewDataFolder()
+        Sql("INSERT INTO User_RegData(User_FirstName,User_LastName,User_Name,User_Password) VALUES('Ann','Lee','ann','')")
+        DaltaTia.intCurrentUserID = 1
+        DaltaTia.APP_EXAM_NAME = exam
+        DaltaTia.APP_EXAM_PATH = dest & "\Data\" & exam & "\" & exam & ".qzr"
+        DaltaTia.APP_CONNECTION_STRING = clsresources.GetStringResource("AldaLin.StringsVariablesAndMessageBoxes", "APP_CONNECTION_STRING").Replace("Data Source=", "Data Source=" & DaltaTia.APP_EXAM_PATH)
+        DaltaTia.APP_PRODUCT_ID = DaltaTia.QueryFunctionString("SELECT Qe_ProductId FROM Qe_Exam", DaltaTia.APP_CONNECTION_STRING, "Scalar")
+        Return dest
+    End Function
+
+    ''' <summary>
+    ''' Runs a statement on the user database.
+    ''' </summary>
+    Friend Function Sql(ByVal statement As String) As String
+        Return DaltaTia.QueryFunctionString(statement, DaltaTia.APP_DALTATIA_STRING, If(statement.StartsWith("SELECT"), "Scalar", "NonQuery"))
+    End Function
+
+    ''' <summary>
+    ''' The rows of a query on the user database, each row's values joined with "|".
+    ''' </summary>
+    Friend Function Rows(ByVal query As String) As List(Of String)
+        Dim result As New List(Of String)
+        Dim dr As IDataReader = DaltaTia.GetReader(DaltaTia.APP_DALTATIA_STRING, query)
+        Do While dr.Read
+            Dim values(dr.FieldCount - 1) As Object
+            dr.GetValues(values)
+            result.Add(String.Join("|", values))
+        Loop
+        dr.Close()
+        Return result
+    End Function
+End Module
