@@ -22,6 +22,10 @@ Module DaltaTia
     Friend dsSuper As New DataSet
     Friend dsReview As New DataSet
     Friend bfrmMainIsLoaded As Boolean
+    ''' <summary>
+    ''' Set when a window closes itself to open the next one, so its closing does not end the program.
+    ''' </summary>
+    Friend bClosedFromSelection As Boolean
     Friend bShowAllNotes As Boolean
     ''' <summary>
     ''' False converts to 0, so both start at zero.

@@ -1773,4 +1773,45 @@ Partial Public Class frmMain
 
     End Sub
 
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+
+    'Form overrides dispose to clean up the component list.
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    Private components As System.ComponentModel.IContainer
+    Private intChartCounter As Integer
+    Private bNoData As Boolean
+    Private intCCNASet As Short
+    Friend WithEvents CheckBox1 As System.Windows.Forms.CheckBox
+    Friend WithEvents pnlHolder_Adaptive As System.Windows.Forms.Panel
+    Friend WithEvents Label45 As System.Windows.Forms.Label
+    Friend WithEvents pnlAdvanceAdaptive As System.Windows.Forms.Panel
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents pnlHolder_Home As System.Windows.Forms.Panel
+    Friend WithEvents pnlHolder_Pretest As System.Windows.Forms.Panel
+    Friend WithEvents btnPrint As System.Windows.Forms.PictureBox
+    Friend WithEvents pnlPretest As System.Windows.Forms.Panel
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents btnSimExam As System.Windows.Forms.PictureBox
+    Friend WithEvents btnPretest As System.Windows.Forms.PictureBox
+    Friend WithEvents btnHome As System.Windows.Forms.PictureBox
+    Friend WithEvents btnSimExercises As System.Windows.Forms.PictureBox
+    Friend WithEvents btnAdaptive As System.Windows.Forms.PictureBox
+    Friend WithEvents ExportHistoryToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ImportHistoryToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FeatureTourToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents btnPrintSim As System.Windows.Forms.PictureBox
+    Friend WithEvents lblSimExamTimeLimit As System.Windows.Forms.Label
+    Friend WithEvents pnlHolder_SimulatedExercise As System.Windows.Forms.Panel
+
 End Class

@@ -172,10 +172,6 @@ Partial Public Class frmUsers
 	''' This field holds a FileInfo and is Nothing until it is assigned.
 	''' </summary>
 	Dim strFiles As System.IO.FileInfo
-	''' <summary>
-	''' This flag starts as False, the Boolean default.
-	''' </summary>
-	Dim bClosedFromSelection As Boolean
     ''' <summary>
     ''' The explicit False here matches the default, so each new form starts with this flag cleared.
     ''' </summary>
