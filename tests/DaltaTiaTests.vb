@@ -108,3 +108,15 @@ Public Class DaltaTiaTests
         Assert.Equal("1", Sql("SELECT User_ID FROM User_RegData WHERE User_Name='ANN'"))
     End Sub
 End Class
+
+Public Class DialogTests
+    <Fact>
+    Public Sub QueryFunctionString_ShowsTheFailingStatementAndGivesEmpty()
+        OpenExam()
+        Dim result As String = "x"
+        Dim shown As List(Of String) = Dialogs.Answer(Sub() result = DaltaTia.QueryFunctionString("SELECT NoSuchColumn FROM User_RegData", DaltaTia.APP_DALTATIA_STRING, "Scalar"))
+        Assert.Equal("", result)
+        Assert.Single(shown)
+        Assert.StartsWith("SELECT NoSuchColumn FROM User_RegData", shown(0))
+    End Sub
+End Class
