@@ -69,6 +69,10 @@ INSERT INTO Qe_TreeQuestion VALUES
 INSERT INTO Qe_TreeAnswer VALUES
   (3, 1, 'Switch'), (3, 1, 'MAC address'), (3, 2, 'Router'), (3, 2, 'IP address'), (3, 0, 'HTTP');
 
+-- The quiz places and grades select-and-place like a tree, so question 6 is in the tree tables too.
+INSERT INTO Qe_TreeQuestion VALUES (6, 1, 'Default ports', 'SSH'), (6, 2, 'Default ports', 'DNS'), (6, 3, 'Default ports', 'HTTP');
+INSERT INTO Qe_TreeAnswer VALUES (6, 1, '22'), (6, 2, '53'), (6, 3, '80'), (6, 0, '25');
+
 INSERT INTO Qe_SelectAndPlaceLeftPane VALUES (6, 'SSH', '22'), (6, 'DNS', '53'), (6, 'HTTP', '80');
 INSERT INTO Qe_SelectAndPlaceRightPane VALUES (6, 1, '22'), (6, 2, '25'), (6, 3, '53'), (6, 4, '80');
 
