@@ -35,7 +35,7 @@ Partial Public Class frmMain
     Friend WithEvents lstSimIndex As System.Windows.Forms.ListBox
 
 
-  Private Sub frmMain_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+  Private Sub frmMain_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
     Me.SkinEngine1.SkinFile = APP_DATA_PATH & "\EngineFiles\Silver.ssk"
 
     rtbMission.ZoomFactor = 0.9
@@ -279,7 +279,7 @@ Partial Public Class frmMain
 
 #Region "Kill Chart History Build"
 
-  Private Sub frmMain_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+  Private Sub frmMain_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
     ' The results panel is blanked and the chart timer stopped before the form goes away.
     Me.htmlui_SimulatedResults.LoadFromString("<html><html>")

@@ -433,15 +433,15 @@ Partial Public Class frmMain
 
 #Region " SimExercise Runner "
 
-    Private Sub btnTryMe_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub btnTryMe_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnTryMe.Click
         SimRunner("TryMe")
     End Sub
 
-    Private Sub btnHelpMe_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub btnHelpMe_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnHelpMe.Click
         SimRunner("HelpMe")
     End Sub
 
-    Private Sub btnShowMe_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub btnShowMe_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnShowMe.Click
         SimRunner("ShowMe")
     End Sub
 
@@ -574,7 +574,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub cmbSims_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub cmbSims_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles cmbSims.SelectedIndexChanged
         Dim sNum As String
 
         If cmbSims.SelectedIndex = 0 Then

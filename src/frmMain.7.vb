@@ -223,7 +223,7 @@ Partial Public Class frmMain
     End Sub
 
 
-    Private Sub exTree_Adaptive_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub exTree_Adaptive_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles exTree_Adaptive.Click
         GetAdaptiveCount()
     End Sub
 
@@ -630,24 +630,24 @@ Partial Public Class frmMain
     End Sub
 
 
-    Private Sub btnHome_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnHome_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnHome.Click
         SetHome()
     End Sub
 
-    Private Sub btnPretest_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnPretest_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPretest.Click
         SetPretest()
     End Sub
 
-    Private Sub btnAdaptive_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnAdaptive_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAdaptive.Click
         SetAdaptive()
     End Sub
 
 
-    Private Sub btnSimExercises_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnSimExercises_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSimExercises.Click
         SetSimExer()
     End Sub
 
-    Private Sub btnSimExam_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnSimExam_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSimExam.Click
         SetSimExam()
     End Sub
 

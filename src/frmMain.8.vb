@@ -28,7 +28,7 @@ Partial Public Class frmMain
 
 #Region " Pretest "
 
-    Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrint.Click
 
         'PREVIEW PRETEST
         If CheckPretestHistory() Then 'HAVE NOT COMPLETED PRETEST
@@ -43,7 +43,7 @@ Partial Public Class frmMain
 
 #Region " Adaptive "
 
-    Private Sub trkAdaptive_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub trkAdaptive_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles trkAdaptive.ValueChanged
 
         'DETERMINE HOW MANY SETS HAVE BEEN CHECKED
         lblAdaptiveCount.Text = trkAdaptive.Value
@@ -54,7 +54,7 @@ Partial Public Class frmMain
 
 #Region " Simulated "
 
-    Private Sub btnPrintSim_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnPrintSim_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrintSim.Click
 
         'PRINT SIMULATED EXAM RESULTS
         BuildSimChartPrintHTML(htmlui_SimulatedResults.Text)
@@ -64,7 +64,7 @@ Partial Public Class frmMain
 
 #Region " Advanced "
 
-    Private Sub chkAdvance_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chkAdvance_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkAdvance.CheckedChanged
 
         'SET ADVANCE ADAPTIVE LEARNING ON OR OFF
         If chkAdvance.Checked Then
@@ -323,7 +323,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub tmrHistoryChartBuild_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tmrHistoryChartBuild_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrHistoryChartBuild.Tick
 
         'CHECK IF HISTORY CHARTS HAVE BUILD AS FAR AS COUNTER, THEN STOP TIMER
         If intChartCounter > intCorrectAdaptiveQuestions And intChartCounter > intWrongAdaptiveQuestions And intChartCounter > intNotAnsweredAdaptiveQuestions Then
@@ -402,7 +402,7 @@ Partial Public Class frmMain
 
 #Region " HTML "
 
-    Private Sub htmlui_Pretest_LinkClicked(ByVal sender As Object, ByVal e As Syncfusion.Windows.Forms.HTMLUI.LinkForwardEventArgs)
+    Private Sub htmlui_Pretest_LinkClicked(ByVal sender As Object, ByVal e As Syncfusion.Windows.Forms.HTMLUI.LinkForwardEventArgs) Handles htmlui_Pretest.LinkClicked
 
         'NOT GOING TO USE THIS
 
@@ -427,7 +427,7 @@ Partial Public Class frmMain
         End Try
     End Sub
 
-    Private Sub htmlui_Home_LinkClicked(ByVal sender As Object, ByVal e As Syncfusion.Windows.Forms.HTMLUI.LinkForwardEventArgs)
+    Private Sub htmlui_Home_LinkClicked(ByVal sender As Object, ByVal e As Syncfusion.Windows.Forms.HTMLUI.LinkForwardEventArgs) Handles htmlui_Home.LinkClicked
 
         'THIS IS WHERE WE INTERCEPT LINKS PASSED FROM THE HOME PAGE
 
@@ -453,7 +453,7 @@ Partial Public Class frmMain
         End Select
     End Sub
 
-    Private Sub htmlui_Pretest_LoadFinished(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub htmlui_Pretest_LoadFinished(ByVal sender As Object, ByVal e As System.EventArgs) Handles htmlui_Pretest.LoadFinished
 
         ' The print document is rebuilt on every load so printing always uses the page now shown.
         PD = New Syncfusion.Windows.Forms.HTMLUI.HTMLUIPrintDocument(htmlui_Pretest.Document)

@@ -8,7 +8,8 @@ dotnet build tests/AldaLin.Tests.vbproj -nologo -v q || exit 1
 runner=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net472/xunit.console.exe)
 out=$(mktemp)
 MONO_IOMAP=all timeout 1500 xvfb-run -a -s "-screen 0 1280x1024x24" \
-    mono "$runner" tests/bin/Debug/net48/AldaLin.Tests.dll -noshadow -parallel none 2>&1 | tee "$out"
+    mono tests/bin/Debug/net48/AldaLin.Tests.exe "$runner" tests/bin/Debug/net48/AldaLin.Tests.exe \
+    -noshadow -parallel none -appdomains denied 2>&1 | tee "$out"
 total=$(grep -oE "Total: [0-9]+" "$out" | awk '{s+=$2} END {print s+0}')
 failed=$(grep -oE "Failed: [0-9]+" "$out" | awk '{s+=$2} END {print s+0}')
 errors=$(grep -oE "Errors: [0-9]+" "$out" | awk '{s+=$2} END {print s+0}')
