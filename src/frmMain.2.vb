@@ -36,6 +36,7 @@ Partial Public Class frmMain
 
 
   Private Sub frmMain_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Call InitControls()
     Me.SkinEngine1.SkinFile = APP_DATA_PATH & "\EngineFiles\Silver.ssk"
 
     rtbMission.ZoomFactor = 0.9

@@ -338,7 +338,7 @@ Partial Public Class frmUsers
                 Next
 
                 If blnQZRDetected = True Then
-                    strRootDir = strFiles.FullName
+                    strRootDir = strFiles.FullName.Replace("/", "\")
 
                     DaltaTia.APP_CONNECTION_STRING = clsresources.GetStringResource("AldaLin.StringsVariablesAndMessageBoxes", "APP_CONNECTION_STRING").Replace("Data Source=", "Data Source=" & strRootDir)
                     drExam = DaltaTia.GetReader(DaltaTia.APP_CONNECTION_STRING, "SELECT Qe_Exam_Desc, Qe_ProductId FROM Qe_Exam")
