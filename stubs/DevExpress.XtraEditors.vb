@@ -225,7 +225,7 @@ Namespace DevExpress.Utils
             Active = True
             Dim text As String = If(args.SuperTip IsNot Nothing, args.SuperTip.ToString(), args.ToolTip)
             If m_HintWindow Is Nothing OrElse m_HintWindow.IsDisposed Then
-                m_HintWindow = New Form()
+                m_HintWindow = New HintWindow()
                 m_HintWindow.FormBorderStyle = FormBorderStyle.None
                 m_HintWindow.ShowInTaskbar = False
                 m_HintWindow.StartPosition = FormStartPosition.Manual
@@ -242,6 +242,18 @@ Namespace DevExpress.Utils
             m_HintWindow.ClientSize = label.PreferredSize
             m_HintWindow.Show()
         End Sub
+
+        ''' <summary>
+        ''' A hint takes no focus, so the control under the mouse keeps it (and its LostFocus does
+        ''' not hide the hint). Mono focuses a form it shows unless the form is disabled.
+        ''' </summary>
+        Private Class HintWindow
+            Inherits Form
+
+            Public Sub New()
+                Enabled = False
+            End Sub
+        End Class
 
         Public Sub HideHint()
             If m_HintWindow IsNot Nothing AndAlso Not m_HintWindow.IsDisposed Then m_HintWindow.Hide()
