@@ -77,13 +77,6 @@ Public Class ReportTests
             f.Show()
             Application.DoEvents()
             Dim click As Action = Sub() f.btnPrint.GetType().GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f.btnPrint, {EventArgs.Empty})
-            If System.Drawing.Printing.PrinterSettings.InstalledPrinters.Count = 0 Then
-                ' Mono reads the page margins from a printer: with none installed the preview
-                ' cannot open.
-                Dim e As TargetInvocationException = Assert.Throws(Of TargetInvocationException)(click)
-                Assert.IsType(Of System.Drawing.Printing.InvalidPrinterException)(e.InnerException)
-                Return
-            End If
             click()
             Application.DoEvents()
             Dim preview As PrintPreviewDialog = Application.OpenForms.OfType(Of PrintPreviewDialog).Single()
