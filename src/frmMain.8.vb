@@ -477,7 +477,7 @@ Partial Public Class frmMain
     Private Sub btnSendFeedback_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSendFeedback.Click
 
         'LOAD FORM FOR FEEDBACK EMAIL
-        Dim frmSendFeed As New frmFeedback
+        Dim frmSendFeed As New frmSendFeedback
         frmSendFeed.Show()
     End Sub
 
