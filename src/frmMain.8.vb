@@ -483,6 +483,33 @@ Partial Public Class frmMain
 
 #End Region
 
+#Region " HELP MENU "
+
+    Private Sub HelpToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HelpToolStripMenuItem.Click
+
+        'OPEN HELP FILE
+        Try
+            Process.Start(APP_DATA_PATH & "\EngineFiles\MelleVioDaltaTia.chm")
+        Catch
+            MessageBox.Show("The help file could not be opened.")
+        End Try
+    End Sub
+
+    Private Sub AboutToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutToolStripMenuItem.Click
+
+        'SHOW PROGRAM AND EXAM VERSIONS
+        MessageBox.Show(strFormTitle & vbCrLf & "Version " & dAppVersion & vbCrLf & vbCrLf & APP_EXAM_DESCRIPTION & vbCrLf & "Exam version " & APP_PRODUCT_VERSION, "About", MessageBoxButtons.OK, MessageBoxIcon.Information)
+    End Sub
+
+    Private Sub ContactUsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ContactUsToolStripMenuItem.Click
+
+        'LOAD FORM FOR FEEDBACK EMAIL
+        Dim frmSendFeed As New frmFeedback
+        frmSendFeed.Show()
+    End Sub
+
+#End Region
+
     Private Sub cmbSimTitle_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbSimTitle.SelectedIndexChanged
 
         ' Sims are numbered from 1; with no selection, SelectedIndex is -1 and this gives 0.

@@ -1,5 +1,6 @@
 -- Router labs (ccna_802_labs.qcs). Steps run by CommandIndex from 1. CommandOutput "-" writes
 -- nothing; NextPrompt "DONE" ends the lab. HasSpecialKey 1 would make CommandInput a key code.
+-- LabDesc starts with the lab number: frmMain reads it from the first two characters.
 
 CREATE TABLE tblCCNALabs (
   LID INTEGER PRIMARY KEY,
@@ -16,7 +17,7 @@ CREATE TABLE tblCommandOutput (
   Completed INTEGER DEFAULT 0
 );
 
-INSERT INTO tblCCNALabs VALUES (1, 'Lab 1: Set the host name'), (2, 'Lab 2: Address an interface');
+INSERT INTO tblCCNALabs VALUES (1, '1 - Set the host name'), (2, '2 - Address an interface');
 
 INSERT INTO tblCommandOutput VALUES
   (1, 1, 'enable', '-', 'Router1#', 0, 0),
