@@ -474,7 +474,7 @@ Partial Public Class frmMain
 
 #Region " SEND FEEDBACK "
 
-    Private Sub btnSendFeedback_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSendFeedback.Click
+    Private Sub btnSendFeedback_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSendFeedback.Click, ContactUsToolStripMenuItem.Click
 
         'LOAD FORM FOR FEEDBACK EMAIL
         Dim frmSendFeed As New frmSendFeedback
@@ -488,24 +488,13 @@ Partial Public Class frmMain
     Private Sub HelpToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HelpToolStripMenuItem.Click
 
         'OPEN HELP FILE
-        Try
-            Process.Start(APP_DATA_PATH & "\EngineFiles\MelleVioDaltaTia.chm")
-        Catch
-            MessageBox.Show("The help file could not be opened.")
-        End Try
+        Process.Start(APP_DATA_PATH & "\EngineFiles\MelleVioDaltaTia.chm")
     End Sub
 
     Private Sub AboutToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutToolStripMenuItem.Click
 
         'SHOW PROGRAM AND EXAM VERSIONS
         MessageBox.Show(strFormTitle & vbCrLf & "Version " & dAppVersion & vbCrLf & vbCrLf & APP_EXAM_DESCRIPTION & vbCrLf & "Exam version " & APP_PRODUCT_VERSION, "About", MessageBoxButtons.OK, MessageBoxIcon.Information)
-    End Sub
-
-    Private Sub ContactUsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ContactUsToolStripMenuItem.Click
-
-        'LOAD FORM FOR FEEDBACK EMAIL
-        Dim frmSendFeed As New frmFeedback
-        frmSendFeed.Show()
     End Sub
 
 #End Region

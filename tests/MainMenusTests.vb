@@ -309,7 +309,7 @@ Public Class MainMenusTests
         Assert.Contains(DaltaTia.APP_PRODUCT_VERSION, shown(0))
 
         main.ContactUsToolStripMenuItem.PerformClick()
-        Assert.NotNull(OpenForm(Of frmFeedback)())
+        Assert.NotNull(OpenForm(Of frmSendFeedback)())
     End Sub
 
     <Fact>
