@@ -124,8 +124,9 @@ Partial Public Class frmUsers
 
     'new function to check whether the user has closed the application
     'from the selection screen or the X button in the top corner of the window.
+    'Application.Exit closes this form again, so a close that Exit itself makes does not call it anew.
     Private Sub frmUsers_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
-        If bClosedFromSelection = False Then
+        If bClosedFromSelection = False AndAlso e.CloseReason <> CloseReason.ApplicationExitCall Then
             Application.Exit()
         End If
     End Sub
