@@ -11,7 +11,7 @@ Partial Public Class frmMain
     Private PD As Syncfusion.Windows.Forms.HTMLUI.HTMLUIPrintDocument    ' The HTML UI Print Document member.
     Private WithEvents btnBeginSimExam As RibbonStyle.RibbonMenuButton
     Friend WithEvents cmbSimTitle As System.Windows.Forms.ComboBox
-    Private strArrCorrectInCat As String()      ' Array to hold all the category info
+    Private strArrCorrectInCat(59) As String    ' Array to hold all the category info; 60 slots, as many as the report reads
     Friend WithEvents chkAdvance As System.Windows.Forms.CheckBox
     Friend WithEvents exTree_Adaptive As AltaVim.WinForms.ExtendedTreeView
     Friend WithEvents lblAdaptiveCount As System.Windows.Forms.Label

@@ -69,4 +69,124 @@ Public Class MainTests
         Assert.False(main.pnlHolder_SimulatedExam.Visible)
     End Sub
 
+    <Fact>
+    Public Sub Pretest_BeginAnswerAndReturn_GradesAndShowsTheReport()
+        OpenMain(DaltaTia.ExamModes.Pretest)
+        Assert.True(main.pnlHolder_Pretest.Visible)
+        Assert.Contains("No Pretest Assessment Found", main.htmlui_Pretest.Text)
+        Dialogs.Answer(Sub() Handler("btnBegin_Click"))
+        Assert.Equal(New List(Of String) From {"9|3", "10|3", "11|3"}, Rows("SELECT QuestionID, CatCode FROM User_Selection_Pretest WHERE User_ID=1 ORDER BY QuestionID"))
+        Assert.Equal(3, DaltaTia.intQuestTotal)
+        Assert.False(main.Visible)
+
+        ' The quiz (frmQuizzer's UpdateGradePretest) marks one right, one wrong, one unanswered.
+        Sql("UPDATE User_Selection_Pretest SET SelectedAnswers = '2', AnswerCode = 'C'  WHERE QuestionID = 9")
+        Sql("UPDATE User_Selection_Pretest SET SelectedAnswers = '1', AnswerCode = 'W'  WHERE QuestionID = 10")
+        Sql("UPDATE User_Selection_Pretest SET SelectedAnswers = '', AnswerCode = 'N'  WHERE QuestionID = 11")
+        DaltaTia.bGradePretest = True
+        OpenMain(DaltaTia.ExamModes.Pretest, True)
+
+        Assert.Equal(New List(Of String) From {"1|33|33"}, Rows("SELECT CatCode, CatScore, TotalScore FROM Pretest_History WHERE User_ID=1 AND ProductID='S9-101'"))
+        Assert.False(DaltaTia.bGradePretest)
+        Assert.Contains("Overall: <!-- ALL -->33%", main.htmlui_Pretest.Text)
+        Assert.Contains("Pretest Assessment: <!-- 1 -->33%", main.htmlui_Pretest.Text)
+
+        Dim shown As List(Of String) = Dialogs.Answer(Sub() Handler("btnPrint_Click"))
+        Assert.Equal(New List(Of String) From {"PrintPreviewDialog"}, shown)
+    End Sub
+
+    <Fact>
+    Public Sub Adaptive_TreeAndSlider_BuildTheDrillSelection()
+        OpenMain(DaltaTia.ExamModes.Adaptive)
+        Assert.True(main.pnlHolder_Adaptive.Visible)
+        ' Every ordinary question enters the drill at priority 1; the three passes are laid out.
+        Assert.Equal("8", Sql("SELECT COUNT(*) FROM Adaptive_Priority WHERE User_ID=1 AND ProductID='S9-101' AND Priority=1"))
+        Assert.Equal(New List(Of String) From {"1|0", "2|0", "3|0"}, Rows("SELECT CurrentPass, HasPassed FROM Adaptive_Pass_History WHERE User_ID=1 ORDER BY CurrentPass"))
+        Dim root = main.exTree_Adaptive.Nodes(0)
+        Assert.Equal(New List(Of String) From {"1", "2"}, Enumerable.Range(0, root.Nodes.Count).Select(Function(i) CStr(root.Nodes(i).Tag)).ToList())
+        Assert.Equal("1-2", CStr(root.Nodes(0).Nodes(1).Tag))
+        Assert.Equal("8", main.lblAdaptiveCount.Text)
+
+        main.trkAdaptive.Value = 5
+        Assert.Equal("5", main.lblAdaptiveCount.Text)
+        Dialogs.Answer(Sub() Handler("btnBeginAdaptive_Click"))
+        Assert.Equal("1,2,3,4,5", String.Join(",", Rows("SELECT SeqID FROM User_Selection_Adaptive WHERE User_ID=1 ORDER BY SeqID")))
+        Assert.Equal(5, DaltaTia.intQuestTotal)
+        Assert.Equal(DaltaTia.ExamModes.Adaptive, DaltaTia.APP_CURRENT_TEST_MODE)
+        Assert.True(main.IsDisposed)
+    End Sub
+
+    <Fact>
+    Public Sub Adaptive_AdvancedFilters_PickMissedQuestionsOrMatchingWords()
+        OpenMain(DaltaTia.ExamModes.Adaptive)
+        Sql("UPDATE Adaptive_Priority SET SortingFix = '2-1', Priority = 2 WHERE QuestionID = 1 AND User_ID=1")
+        Sql("UPDATE Adaptive_Priority SET SortingFix = '2-8', Priority = 2 WHERE QuestionID = 8 AND User_ID=1")
+        main.chkAdvance.Checked = True
+        Assert.True(main.pnlAdvanceAdaptive.Enabled)
+        Assert.False(main.trkAdaptive.Enabled)
+        main.cmbByPriority.SelectedIndex = 1  ' Missed in the current pass
+        Dialogs.Answer(Sub() Handler("btnBeginAdaptive_Click"))
+        Assert.Equal(New List(Of String) From {"1|1", "8|2"}, Rows("SELECT QuestionID, CatCode FROM User_Selection_Adaptive WHERE User_ID=1 ORDER BY QuestionID"))
+
+        OpenMain(DaltaTia.ExamModes.Adaptive, True)
+        main.chkAdvance.Checked = True
+        main.txtAdvanceWordSrc.Text = "OSI"
+        Dialogs.Answer(Sub() Handler("btnBeginAdaptive_Click"))
+        Assert.Equal(New List(Of String) From {"1", "3"}, Rows("SELECT QuestionID FROM User_Selection_Adaptive WHERE User_ID=1 ORDER BY QuestionID"))
+    End Sub
+
+    <Fact>
+    Public Sub Adaptive_NothingMatches_SaysSoAndStaysOnTheSelection()
+        OpenMain(DaltaTia.ExamModes.Adaptive)
+        main.chkAdvance.Checked = True
+        main.cmbByPriority.SelectedIndex = 3  ' Answered correctly in the current pass: none yet
+        Dim shown As List(Of String) = Dialogs.Answer(Sub() Handler("btnBeginAdaptive_Click"))
+        Assert.Equal(New List(Of String) From {"Sorry, no questions meet that search criteria."}, shown)
+        Assert.True(Field(Of Boolean)("bNoData"))
+        Assert.Equal("0", Sql("SELECT COUNT(*) FROM User_Selection_Adaptive"))
+        Assert.False(main.IsDisposed)
+        Assert.True(main.pnlAdvanceAdaptive.Enabled)
+    End Sub
+
+    ''' <summary>
+    ''' Drills all eight questions, answers the first few right and the rest wrong as frmQuizzer's
+    ''' UpdateGradeAdaptive records them, and comes back to frmMain.
+    ''' </summary>
+    Private Sub DrillAndReturn(ByVal correct As Integer)
+        OpenMain(DaltaTia.ExamModes.Adaptive)
+        Dialogs.Answer(Sub() Handler("btnBeginAdaptive_Click"))
+        Dim ids As List(Of String) = Rows("SELECT QuestionID FROM User_Selection_Adaptive WHERE User_ID=1 ORDER BY QuestionID")
+        Assert.Equal(8, ids.Count)
+        For i As Integer = 0 To ids.Count - 1
+            Dim code As String = If(i < correct, "C", "W")
+            Dim priority As Integer = If(i < correct, 3, 2)
+            Sql("UPDATE User_Selection_Adaptive SET SelectedAnswers = '1', AnswerCode = '" & code & "' WHERE QuestionID = " & ids(i) & " AND User_ID=1")
+            Sql("UPDATE Adaptive_Priority SET SortingFix = '" & priority & "-" & ids(i) & "', Priority = " & priority & " WHERE QuestionID = " & ids(i) & " AND User_ID=1")
+        Next
+        OpenMain(DaltaTia.ExamModes.Adaptive, True)
+    End Sub
+
+    <Fact>
+    Public Sub Adaptive_PassReached_MarksThePassAndShowsFrmPassed()
+        DrillAndReturn(6)
+        Assert.Equal(New List(Of String) From {"1|1|75|6|2", "2|0|0|0|0", "3|0|0|0|0"}, Rows("SELECT CurrentPass, HasPassed, Pass_Score, Pass_Correct, Pass_Wrong FROM Adaptive_Pass_History WHERE User_ID=1 ORDER BY CurrentPass"))
+        Assert.Equal(2, DaltaTia.intCurrentPass)
+        Assert.StartsWith("Congratulations on completing the First Pass!", DaltaTia.strCompletedMsg)
+        Assert.Contains(Application.OpenForms.Cast(Of Form), Function(f) TypeOf f Is frmPassed)
+        ' The next pass starts over: every question back at priority 1, the selection emptied.
+        Assert.Equal("8", Sql("SELECT COUNT(*) FROM Adaptive_Priority WHERE User_ID=1 AND Priority=1"))
+        Assert.Equal("0", Sql("SELECT COUNT(*) FROM User_Selection_Adaptive"))
+    End Sub
+
+    <Fact>
+    Public Sub Adaptive_PassNotReached_RecordsTheScoreAndStaysOnPassOne()
+        DaltaTia.strCompletedMsg = ""
+        DrillAndReturn(5)
+        Assert.Equal(New List(Of String) From {"1|0|62|5|3"}, Rows("SELECT CurrentPass, HasPassed, Pass_Score, Pass_Correct, Pass_Wrong FROM Adaptive_Pass_History WHERE User_ID=1 AND CurrentPass=1"))
+        Assert.Equal(1, DaltaTia.intCurrentPass)
+        Assert.Equal("", DaltaTia.strCompletedMsg)
+        Assert.DoesNotContain(Application.OpenForms.Cast(Of Form), Function(f) TypeOf f Is frmPassed)
+        Assert.Equal("5", Sql("SELECT COUNT(*) FROM Adaptive_Priority WHERE User_ID=1 AND Priority=3"))
+    End Sub
+
 End Class
