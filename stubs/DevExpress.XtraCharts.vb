@@ -652,7 +652,11 @@ Namespace DevExpress.XtraCharts
                 Using g As Graphics = Graphics.FromImage(bmp)
                     Model.Draw(g, New Rectangle(0, 0, w, h), Font)
                 End Using
-                bmp.Save(filePath, format)
+                ' Through a FileStream, so MONO_IOMAP maps the code's backslash paths as it does for
+                ' other file I/O (GDI+ would write a file whose name holds the backslashes).
+                Using fs As New IO.FileStream(filePath, IO.FileMode.Create)
+                    bmp.Save(fs, format)
+                End Using
             End Using
         End Sub
 

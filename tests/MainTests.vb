@@ -1,5 +1,6 @@
 Imports System.Reflection
-Imports Syncfusion.Windows.Forms.HTMLUI
+Imports System.Drawing
+Imports DevExpress.XtraReports.UI
 
 ''' <summary>
 ''' The exam dashboard (frmMain) on the sample exam, opened as frmUsers opens it: home panel,
@@ -39,7 +40,11 @@ Public Class MainTests
     End Sub
 
     Private Function Field(Of T)(ByVal name As String) As T
-        Return CType(GetType(frmMain).GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance Or BindingFlags.Public).GetValue(main), T)
+        Dim flags As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance Or BindingFlags.Public
+        Dim f As FieldInfo = GetType(frmMain).GetField(name, flags)
+        ' A WithEvents control is a property over a hidden field.
+        If f Is Nothing Then Return CType(GetType(frmMain).GetProperty(name, flags).GetValue(main), T)
+        Return CType(f.GetValue(main), T)
     End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose
@@ -187,6 +192,117 @@ Public Class MainTests
         Assert.Equal("", DaltaTia.strCompletedMsg)
         Assert.DoesNotContain(Application.OpenForms.Cast(Of Form), Function(f) TypeOf f Is frmPassed)
         Assert.Equal("5", Sql("SELECT COUNT(*) FROM Adaptive_Priority WHERE User_ID=1 AND Priority=3"))
+    End Sub
+
+    ''' <summary>
+    ''' Runs an action that opens modal windows; for each one, records what the probe reads while
+    ''' it is up, then closes it.
+    ''' </summary>
+    Private Function WhileModal(ByVal action As Action, ByVal probe As Func(Of Form, String)) As List(Of String)
+        Dim seen As New List(Of String)
+        Dim timer As New Timer With {.Interval = 50}
+        AddHandler timer.Tick,
+            Sub()
+                For Each f As Form In New List(Of Form)(Application.OpenForms.Cast(Of Form))
+                    If f.Modal AndAlso f.Visible Then
+                        seen.Add(probe(f))
+                        f.Close()
+                    End If
+                Next
+            End Sub
+        timer.Start()
+        Try
+            action()
+        Finally
+            timer.Stop()
+            timer.Dispose()
+        End Try
+        Return seen
+    End Function
+
+    ''' <summary>
+    ''' Starts simulated exam #1 from the panel, answers it as frmQuizzer's UpdateGradeSimulated
+    ''' records answers, and comes back to frmMain, returning the results report's score label.
+    ''' </summary>
+    Private Function SimulatedExamAndReturn(ByVal codes As String()) As XRLabel
+        OpenMain(DaltaTia.ExamModes.Home)
+        Handler("btnSimExam_Click")
+        Assert.True(main.pnlHolder_SimulatedExam.Visible)
+        Assert.Contains("No history found", main.htmlui_SimulatedResults.Text)
+        Assert.Equal(New Object() {"Simulated Exam #1"}, main.cmbSimTitle.Items.Cast(Of Object).ToArray())
+        Assert.Equal("30", main.lblSimExamTimeLimit.Text)
+        Dialogs.Answer(Sub() Handler("btnBeginSimExam_Click"))
+        Assert.Equal(New List(Of String) From {"12|4|1", "13|4|1", "14|4|1"}, Rows("SELECT QuestionID, CatCode, ExamNumber FROM User_Selection_Simulated WHERE User_ID=1 ORDER BY QuestionID"))
+        Assert.Equal(3, DaltaTia.intQuestTotal)
+        Assert.Equal(DaltaTia.ExamModes.Simulated, DaltaTia.APP_CURRENT_TEST_MODE)
+        Assert.Equal("30", DaltaTia.bTimeAllottedMts)
+        Assert.False(main.Visible)
+
+        For i As Integer = 0 To codes.Length - 1
+            Sql("UPDATE User_Selection_Simulated SET SelectedAnswers = '1', AnswerCode = '" & codes(i) & "'  WHERE QuestionID = " & (12 + i))
+        Next
+        Dim report As XtraReport1 = Nothing
+        Dim shown As List(Of String) = WhileModal(Sub() OpenMain(DaltaTia.ExamModes.Simulated, True),
+                                                  Function(f)
+                                                      report = TryCast(f.Tag, XtraReport1)
+                                                      Return f.Name
+                                                  End Function)
+        Assert.Equal(New List(Of String) From {"ReportPreview"}, shown)
+        Assert.True(main.Visible)
+        Return report.lblScore
+    End Function
+
+    <Fact>
+    Public Sub SimulatedExam_BelowThePassScore_IsGradedReportedAndListedInTheHistory()
+        Dim score As XRLabel = SimulatedExamAndReturn(New String() {"C", "C", "W"})
+        Assert.Equal(New List(Of String) From {"1|4|2|1|0|67|3"}, Rows("SELECT ExamNumber, CatCode, Correct, Wrong, NoAnswer, CatScore, TotalSimQuestions FROM Simulated_Pass_History WHERE User_ID=1 AND ProductID='S9-101'"))
+        Assert.Equal("Your Score: 67%", score.Text)
+        Assert.Equal(Color.Red, score.ForeColor)
+        Assert.Equal(New List(Of String) From {"1|1|0|0", "2|1|0|0", "3|0|1|0"}, Rows("SELECT ChapterCode, Correct, Wrong, NotAnswered FROM Simulated_Results_By_Chapter WHERE User_ID=1 AND Mode='Simulated' ORDER BY ChapterCode"))
+
+        ' The history page lists the exam with its chart.
+        Assert.Contains("Simulated Exam #1 taken", main.htmlui_SimulatedResults.Text)
+        Assert.Contains("67% (2 of 3 correct)", main.htmlui_SimulatedResults.Text)
+        Assert.Contains("SimChart\1\1.png", main.htmlui_SimulatedResults.Text)
+        Assert.True(File.Exists(DaltaTia.APP_DATA_PATH & "/EngineFiles/HTML/SimChart/1/1.png"))
+
+        ' Print shows the page with its header filled in, then puts the page back.
+        Dim printed As List(Of String) = WhileModal(Sub() Handler("btnPrintSim_Click"), Function(f) f.GetType().Name & ": " & main.htmlui_SimulatedResults.Text)
+        Assert.Single(printed)
+        Assert.StartsWith("PrintPreviewDialog", printed(0))
+        Assert.Contains("Name: Ann Lee (ann)", printed(0))
+        Assert.Contains("Exam: SAMPLE101", printed(0))
+        Assert.DoesNotContain("Name: Ann Lee", main.htmlui_SimulatedResults.Text)
+    End Sub
+
+    <Fact>
+    Public Sub SimulatedExam_AtOrAboveThePassScore_ReportsAPass()
+        Dim score As XRLabel = SimulatedExamAndReturn(New String() {"C", "C", "C"})
+        Assert.Equal("100", Sql("SELECT CatScore FROM Simulated_Pass_History WHERE User_ID=1"))
+        Assert.Equal("Your Score: 100%", score.Text)
+        Assert.Equal(Color.Green, score.ForeColor)
+    End Sub
+
+    <Fact>
+    Public Sub ClearHistory_RemovesTheUsersHistoryAndRebuildsThePanels()
+        DrillAndReturn(5)
+        Sql("INSERT INTO Pretest_History (ProductID,User_ID,CatCode,CatScore,TotalScore) VALUES('S9-101',1,1,50,50)")
+        Sql("INSERT INTO Simulated_Pass_History (ExamNumber,ProductID,User_ID,CatCode,Correct,Wrong,NoAnswer,CatScore,TotalSimQuestions) VALUES(1,'S9-101',1,4,1,2,0,33,3)")
+        Sql("INSERT INTO Simulated_Results_By_Chapter(User_ID,Product_ID,ChapterCode,Correct,Wrong,NotAnswered,ChapterDesc,Mode) VALUES(1,'S9-101',2,1,0,0,'IP Addressing','Simulated')")
+        OpenMain(DaltaTia.ExamModes.Home, True)
+        Assert.Contains("Simulated Exam #1", main.htmlui_SimulatedResults.Text)
+
+        Dim shown As List(Of String) = Dialogs.Answer(Sub() GetType(frmMain).GetMethod("ClearHistoryToolStripMenuItem1_Click", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(main, New Object() {main, EventArgs.Empty}), "Yes")
+        Assert.Equal(New List(Of String) From {"Are you sure you want to delete All Prior History?", "History has been cleared"}, shown)
+        For Each table As String In New String() {"Pretest_History", "Simulated_Pass_History", "Simulated_Results_By_Chapter", "User_Selection_Pretest", "User_Selection_Adaptive", "User_Selection_Simulated"}
+            Assert.Equal(table & " 0", table & " " & Sql("SELECT COUNT(*) FROM " & table & " WHERE User_ID=1"))
+        Next
+        ' The rebuild lays out a fresh drill: three new passes, every question back at priority 1.
+        Assert.Equal(New List(Of String) From {"1|0|0", "2|0|0", "3|0|0"}, Rows("SELECT CurrentPass, HasPassed, Pass_Score FROM Adaptive_Pass_History WHERE User_ID=1 ORDER BY CurrentPass"))
+        Assert.Equal("8", Sql("SELECT COUNT(*) FROM Adaptive_Priority WHERE User_ID=1 AND Priority=1"))
+        Assert.Contains("No history found", main.htmlui_SimulatedResults.Text)
+        Assert.Contains("No Pretest Assessment Found", main.htmlui_Pretest.Text)
+        Assert.False(Field(Of Control)("btnPrintHistAnal").Visible)
     End Sub
 
 End Class
