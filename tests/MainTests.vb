@@ -112,11 +112,17 @@ Public Class MainTests
         Assert.Equal("1-2", CStr(root.Nodes(0).Nodes(1).Tag))
         Assert.Equal("8", main.lblAdaptiveCount.Text)
 
-        main.trkAdaptive.Value = 5
+        ' Leaving out the second category counts the first one's five questions.
+        root.Nodes(1).Checked = False
+        root.Nodes(1).Nodes(0).Checked = False
+        root.Nodes(1).Nodes(1).Checked = False
+        Handler("exTree_Adaptive_Click")
         Assert.Equal("5", main.lblAdaptiveCount.Text)
+        main.trkAdaptive.Value = 3
+        Assert.Equal("3", main.lblAdaptiveCount.Text)
         Dialogs.Answer(Sub() Handler("btnBeginAdaptive_Click"))
-        Assert.Equal("1,2,3,4,5", String.Join(",", Rows("SELECT SeqID FROM User_Selection_Adaptive WHERE User_ID=1 ORDER BY SeqID")))
-        Assert.Equal(5, DaltaTia.intQuestTotal)
+        Assert.Equal(New List(Of String) From {"1|1", "2|1", "3|1"}, Rows("SELECT SeqID, CatCode FROM User_Selection_Adaptive WHERE User_ID=1 ORDER BY SeqID"))
+        Assert.Equal(3, DaltaTia.intQuestTotal)
         Assert.Equal(DaltaTia.ExamModes.Adaptive, DaltaTia.APP_CURRENT_TEST_MODE)
         Assert.True(main.IsDisposed)
     End Sub
