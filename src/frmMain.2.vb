@@ -288,8 +288,9 @@ Partial Public Class frmMain
 
     Me.tmrHistoryChartBuild.Stop()
 
-    ' Only a close not made from a selection ends the whole application.
-    If bClosedFromSelection = False Then
+    ' Only a close not made from a selection ends the whole application; a close that
+    ' Application.Exit itself makes does not call it anew.
+    If bClosedFromSelection = False AndAlso e.CloseReason <> CloseReason.ApplicationExitCall Then
             Me.tmrHistoryChartBuild.Stop()
             Application.Exit()
         End If
