@@ -587,6 +587,7 @@ Partial Public Class frmQuizzer
             Exit Sub
         End If
         bShowAllNotes = False
+        intNoteID = intQuestCode
         Dim rptNotes As New xtraRptNOTES
         rptNotes.ShowPreviewDialog()
     End Sub
@@ -698,7 +699,7 @@ Partial Public Class frmQuizzer
     End Sub
 
     Private Sub ContactUsToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ContactUsToolStripMenuItem.Click, btnSendFeedback.Click
-        Dim frmSendFeed As New frmFeedback
+        Dim frmSendFeed As New frmSendFeedback
         frmSendFeed.ShowDialog()
     End Sub
 #End Region

@@ -27,6 +27,7 @@ Public Class QuizzerTests
     Private Function OpenQuiz(ByVal mode As DaltaTia.ExamModes) As frmQuizzer
         DaltaTia.APP_CURRENT_TEST_MODE = mode
         DaltaTia.bExplanationOpen = False
+        DaltaTia.APP_EXAM_SCENARIO_PATH = DaltaTia.APP_DATA_PATH & "\Data\" & DaltaTia.APP_EXAM_NAME & "\Scenario\"
         Dim f As New frmQuizzer
         f.Show()
         Application.DoEvents()
@@ -83,6 +84,8 @@ Public Class QuizzerTests
         Try
             f.RadioButtonC.Checked = True
             NextQuestion(f)
+            Assert.Contains("A small office has three hosts", f.htmluiScenario.Document.Text)
+            Assert.True(f.tabQuizzer.TabPages.Contains(f.tabScenario))
             f.CheckBoxA.Checked = True
             f.CheckBoxB.Checked = True
             NextQuestion(f)
@@ -106,8 +109,8 @@ Public Class QuizzerTests
         Finally
             f.Dispose()
         End Try
-        Assert.Equal(New List(Of String) From {"1|C|C|3", "2|1|2|3|C|3", "3|OSI Layers-Layer 2 - Data Link-MAC address,Switch|Layer 3 - Network-IP address,Router|C|3",
-                                               "4| 255.255.255.0 |C|3", "5|AB|C|3", "6|Default ports-DNS-53|HTTP-80|SSH-22|C|3",
+        Assert.Equal(New List(Of String) From {"1|C|C|3", "2|1|2|3|C|3", "3|Layer 2 - Data Link-MAC address,Switch|Layer 3 - Network-IP address,Router|C|3",
+                                               "4| 255.255.255.0 |C|3", "5|AB|C|3", "6|DNS-53|HTTP-80|SSH-22|C|3",
                                                "7|Authentication verifies the identity of a user; authorization grants that user rights to resources.|C|3"},
                      Rows("SELECT s.QuestionID, s.SelectedAnswers, s.AnswerCode, p.Priority FROM User_Selection_Adaptive s INNER JOIN Adaptive_Priority p ON s.QuestionID = p.QuestionID ORDER BY s.QuestionID"))
     End Sub
@@ -299,7 +302,7 @@ Public Class QuizzerTests
         Dim f As frmQuizzer = OpenQuiz(DaltaTia.ExamModes.Adaptive)
         Try
             Assert.Contains("Sample Networking Essentials", Dialogs.Answer(Sub() Member(f, "aboutToolStripMenuItem").PerformClick())(0))
-            Assert.Equal(New List(Of String) From {"frmFeedback"}, Dialogs.Answer(Sub() f.ContactUsToolStripMenuItem.PerformClick()))
+            Assert.Equal(New List(Of String) From {"frmSendFeedback"}, Dialogs.Answer(Sub() f.ContactUsToolStripMenuItem.PerformClick()))
             EndQuiz(f)
         Finally
             f.Dispose()
@@ -335,14 +338,14 @@ Public Class QuizzerTests
             Invoke(f, "chkFeedBackPNL_Click", f.chkFeedBackPNL, EventArgs.Empty)
             DropOn(f, "Switch", "Layer 3 - Network")
             NextQuestion(f)
-            Assert.Equal("OSI Layers-Layer 3 - Network-Switch|W", Answer("User_Selection_Adaptive", 3))
+            Assert.Equal("Layer 2 - Data Link|Layer 3 - Network-Switch|W", Answer("User_Selection_Adaptive", 3))
             Member(f, "btnPrevious").PerformClick()
             Assert.Equal("Switch", f.tvwQuestion.Nodes(0).Nodes(1).Nodes(0).Text)
             EndQuiz(f)
         Finally
             f.Dispose()
         End Try
-        Assert.Equal("OSI Layers-Layer 3 - Network-Switch|W", Answer("User_Selection_Adaptive", 3))
+        Assert.Equal("Layer 2 - Data Link|Layer 3 - Network-Switch|W", Answer("User_Selection_Adaptive", 3))
     End Sub
 
     <Fact>
