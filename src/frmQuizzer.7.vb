@@ -639,20 +639,16 @@ Partial Public Class frmQuizzer
     End Sub
 
     Private Sub btnEndExam_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnEndExam.Click, endToolStripMenuItem.Click
+        If MessageBox.Show("Are you sure you want to end this exam?", "End Exam", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.No Then Exit Sub
+        bAllowFormClose = True
         Me.Close()
     End Sub
 
     ''' <summary>
-    ''' Ends the exam, asking first unless time ran out: the last answer is saved, and a pretest is
-    ''' left to be graded when the dashboard loads (bGradePretest).
+    ''' However the window closes, the exam ends: the last answer is saved, and a pretest is left
+    ''' to be graded when the dashboard loads (bGradePretest).
     ''' </summary>
     Private Sub frmQuizzer_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        If Not bAllowFormClose Then
-            If MessageBox.Show("Are you sure you want to end this exam?", "End Exam", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.No Then
-                e.Cancel = True
-                Exit Sub
-            End If
-        End If
         tmrCountdown.Stop()
         PreserveAnswer()
         If APP_CURRENT_TEST_MODE = ExamModes.Pretest Then bGradePretest = True

@@ -44,6 +44,14 @@ Public Class QuizzerTests
     ''' <summary>
     ''' A control or menu item that the form keeps private.
     ''' </summary>
+    ''' <summary>
+    ''' Closes the quiz window (a failed check may leave it open).
+    ''' </summary>
+    Private Sub CloseQuiz(ByVal f As frmQuizzer)
+        f.Close()
+        f.Dispose()
+    End Sub
+
     Private Function Member(ByVal f As frmQuizzer, ByVal name As String) As Object
         Return GetType(frmQuizzer).GetProperty(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f, Nothing)
     End Function
@@ -107,7 +115,7 @@ Public Class QuizzerTests
             DropOn(f, "80", "HTTP")
             EndQuiz(f)
         Finally
-            f.Dispose()
+            CloseQuiz(f)
         End Try
         Assert.Equal(New List(Of String) From {"1|C|C|3", "2|1|2|3|C|3", "3|Layer 2 - Data Link-MAC address,Switch|Layer 3 - Network-IP address,Router|C|3",
                                                "4| 255.255.255.0 |C|3", "5|AB|C|3", "6|DNS-53|HTTP-80|SSH-22|C|3",
@@ -136,7 +144,7 @@ Public Class QuizzerTests
             Next
             Assert.Equal(New List(Of String) From {"Are you sure you want to end this exam?"}, EndQuiz(f))
         Finally
-            f.Dispose()
+            CloseQuiz(f)
         End Try
         Assert.Equal(New List(Of String) From {"9|B|C", "10|A|W", "11||N"}, Rows("SELECT QuestionID, SelectedAnswers, AnswerCode FROM User_Selection_Pretest ORDER BY QuestionID"))
         Assert.True(DaltaTia.bGradePretest)
@@ -169,7 +177,7 @@ Public Class QuizzerTests
             Assert.False(f.Visible)
             Assert.EndsWith("|W", Answer("User_Selection_Simulated", question))
         Finally
-            f.Dispose()
+            CloseQuiz(f)
         End Try
     End Sub
 
@@ -200,7 +208,7 @@ Public Class QuizzerTests
             Assert.False(f.picMarked.Visible)
             EndQuiz(f)
         Finally
-            f.Dispose()
+            CloseQuiz(f)
         End Try
         Assert.Equal("1", Sql("SELECT Marked FROM Adaptive_Priority WHERE QuestionID=10"))
         Assert.Equal("|N", Answer("User_Selection_Adaptive", 1))
@@ -232,7 +240,7 @@ Public Class QuizzerTests
             Assert.False(f.pnlFeedBack.Visible)
             EndQuiz(f)
         Finally
-            f.Dispose()
+            CloseQuiz(f)
         End Try
     End Sub
 
@@ -261,7 +269,7 @@ Public Class QuizzerTests
             Assert.True(DaltaTia.bShowAllNotes)
             EndQuiz(f)
         Finally
-            f.Dispose()
+            CloseQuiz(f)
         End Try
     End Sub
 
@@ -275,7 +283,7 @@ Public Class QuizzerTests
             Assert.Equal(New List(Of String) From {"There are no notes for this exam."}, Dialogs.Answer(Sub() Member(f, "viewALLNotesToolStripMenuItem").PerformClick()))
             EndQuiz(f)
         Finally
-            f.Dispose()
+            CloseQuiz(f)
         End Try
     End Sub
 
@@ -290,7 +298,7 @@ Public Class QuizzerTests
             Assert.True(seen(0) = "PrintPreviewDialog" OrElse seen(0).Contains("printer"), seen(0))
             EndQuiz(f)
         Finally
-            f.Dispose()
+            CloseQuiz(f)
         End Try
     End Sub
 
@@ -305,7 +313,7 @@ Public Class QuizzerTests
             Assert.Equal(New List(Of String) From {"frmSendFeedback"}, Dialogs.Answer(Sub() f.ContactUsToolStripMenuItem.PerformClick()))
             EndQuiz(f)
         Finally
-            f.Dispose()
+            CloseQuiz(f)
         End Try
     End Sub
 
@@ -322,9 +330,8 @@ Public Class QuizzerTests
             NextQuestion(f)
             Assert.Equal("|N", Answer("User_Selection_Adaptive", 2))
             Assert.Equal("1", Sql("SELECT Priority FROM Adaptive_Priority WHERE QuestionID=2"))
-            Dialogs.Answer(Sub() f.Close(), "Yes")
         Finally
-            f.Dispose()
+            CloseQuiz(f)
         End Try
     End Sub
 
@@ -343,7 +350,7 @@ Public Class QuizzerTests
             Assert.Equal("Switch", f.tvwQuestion.Nodes(0).Nodes(1).Nodes(0).Text)
             EndQuiz(f)
         Finally
-            f.Dispose()
+            CloseQuiz(f)
         End Try
         Assert.Equal("Layer 2 - Data Link|Layer 3 - Network-Switch|W", Answer("User_Selection_Adaptive", 3))
     End Sub
@@ -359,7 +366,7 @@ Public Class QuizzerTests
             f.txtFill1.Text = "tcp 443"
             EndQuiz(f)
         Finally
-            f.Dispose()
+            CloseQuiz(f)
         End Try
         Assert.Equal("tcp 443|C", Answer("User_Selection_Simulated", 11))
     End Sub
