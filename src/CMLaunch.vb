@@ -66,11 +66,11 @@ Module CMLaunch
         Dim s As String
         Dim d As String
         For Each s In Directory.GetFiles(path)
-            ' Keeps only the text after the last backslash. Files come first, then subfolders.
-            paths.Add(s.Substring(s.LastIndexOf("\") + 1, s.Length - s.LastIndexOf("\") - 1))
+            ' Keeps only the name after the last separator. Files come first, then subfolders.
+            paths.Add(System.IO.Path.GetFileName(s))
         Next
         For Each d In Directory.GetDirectories(path)
-            paths.Add(d.Substring(d.LastIndexOf("\") + 1, d.Length - d.LastIndexOf("\") - 1))
+            paths.Add(System.IO.Path.GetFileName(d))
         Next
         Return DirectCast(paths.ToArray(GetType(String)), String())
     End Function

@@ -1,3 +1,5 @@
+Imports System.Net
+
 ''' <summary>
 ''' Lays out a fresh data folder from install/ for a test and points the program's globals at it,
 ''' as frmUsers does when it starts and opens an exam.
@@ -61,4 +63,24 @@ Friend Module TestData
         dr.Close()
         Return result
     End Function
+
+    ''' <summary>
+    ''' Runs action with the program's web requests going through the update-server stand-in, as
+    ''' http_proxy sends them, started on a free port with the given settings file.
+    ''' </summary>
+    Friend Sub WithUpdateServer(ByVal versions As String, ByVal action As Action)
+        Dim settings As String = Path.GetTempFileName()
+        File.WriteAllText(settings, versions)
+        Dim server As Process = Process.Start(New ProcessStartInfo("mono", """" & RepoRoot & "/stubs/UpdateServer/bin/Debug/net48/UpdateServer.exe"" 0 """ & settings & """") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Dim saved As IWebProxy = WebRequest.DefaultWebProxy
+        Try
+            ' The server's first line is "listening on 127.0.0.1:PORT".
+            WebRequest.DefaultWebProxy = New WebProxy("http://" & server.StandardOutput.ReadLine().Split(" "c).Last())
+            action()
+        Finally
+            WebRequest.DefaultWebProxy = saved
+            server.Kill()
+            server.WaitForExit()
+        End Try
+    End Sub
 End Module

@@ -1,0 +1,52 @@
+Imports System.Threading
+
+''' <summary>
+''' The program's start and its crash report, and the build that holds every first-commit file.
+''' </summary>
+Public Class StartTests
+
+    <Fact>
+    Public Sub Start_FrmBaseStaysHiddenAndOpensFrmUsersWithNoUsersAndBothExams()
+        NewDataFolder()
+        WithUpdateServer("",
+            Sub()
+                Dim base As New frmBase
+                Dialogs.Answer(Sub() base.Show())
+                Dim users As frmUsers = Application.OpenForms.OfType(Of frmUsers).Single()
+                Try
+                    Assert.False(base.Visible)
+                    Assert.True(users.Visible)
+                    Assert.Equal("", users.lblUser_1.Text)
+                    Assert.Equal(New List(Of String) From {"CCNA802", "SAMPLE101"}, Rows("SELECT ExamName FROM ExamList ORDER BY ExamName"))
+                Finally
+                    DaltaTia.bClosedFromSelection = True
+                    users.Close()
+                    base.Close()
+                End Try
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub UnhandledErrorOnTheUIThread_OpensTheCrashReportWithTheExamFolder()
+        OpenExam()
+        DaltaTia.FileList = ""
+        Dim shown As List(Of String) = Dialogs.Answer(Sub() CMLaunch.Application_ThreadException(Nothing, New ThreadExceptionEventArgs(New InvalidOperationException("Lost the question."))))
+        Assert.Equal({"frmSendFeedback"}, shown.ToArray())
+        Assert.Equal("Lost the question.", DaltaTia.ErrorMessage)
+        ' The exam folder's files and subfolders, each by name alone after a ";".
+        For Each name As String In {";SAMPLE101.qzr", ";Scenario", ";Simulations"}
+            Assert.Contains(name, DaltaTia.FileList)
+        Next
+        Assert.DoesNotContain("/", DaltaTia.FileList)
+    End Sub
+
+    <Fact>
+    Public Sub Build_HoldsEveryFileOfTheProgram()
+        Assert.DoesNotContain("Compile Remove", File.ReadAllText(RepoRoot & "/src/AldaLin.vbproj"))
+        Dim program As Reflection.Assembly = GetType(frmMain).Assembly
+        For Each vb As String In Directory.GetFiles(RepoRoot & "/src", "*.vb")
+            Dim declared As Text.RegularExpressions.Match = Text.RegularExpressions.Regex.Match(File.ReadAllText(vb), "^\s*(?:Partial\s+)?(?:Public\s+|Friend\s+)?(?:Partial\s+)?(?:Class|Module)\s+(\w+)", Text.RegularExpressions.RegexOptions.Multiline)
+            If declared.Success Then Assert.True(program.GetTypes().Any(Function(t) t.Name = declared.Groups(1).Value), Path.GetFileName(vb) & ": " & declared.Groups(1).Value)
+        Next
+    End Sub
+End Class
