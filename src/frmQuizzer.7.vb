@@ -645,14 +645,19 @@ Partial Public Class frmQuizzer
     End Sub
 
     ''' <summary>
-    ''' However the window closes, the exam ends: the last answer is saved, and a pretest is left
-    ''' to be graded when the dashboard loads (bGradePretest).
+    ''' However the window closes, the exam ends: the last answer is saved, a pretest is left to be
+    ''' graded when the dashboard loads (bGradePretest), and a new dashboard opens, as the router
+    ''' labs return to it. A close that Application.Exit makes only ends the exam.
     ''' </summary>
     Private Sub frmQuizzer_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         tmrCountdown.Stop()
         PreserveAnswer()
         If APP_CURRENT_TEST_MODE = ExamModes.Pretest Then bGradePretest = True
         bAllowFormClose = True
+        If e.CloseReason <> CloseReason.ApplicationExitCall Then
+            Dim myMainForm As New frmMain
+            myMainForm.Show()
+        End If
     End Sub
 #End Region
 

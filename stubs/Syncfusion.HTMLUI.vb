@@ -323,6 +323,8 @@ Namespace Syncfusion.Windows.Forms.HTMLUI
         Public Sub New()
             MyBase.New()
             BackColor = Color.White
+            ' A page is black on white unless the code says otherwise, whatever its parent's colours.
+            ForeColor = Color.Black
             m_Document = New HTMLUIDocument("", Me)
         End Sub
 

@@ -19,9 +19,7 @@ Public Class MainTests
     ''' </summary>
     Private Function OpenMain(ByVal mode As DaltaTia.ExamModes, Optional ByVal opened As Boolean = False) As frmMain
         If Not opened Then
-            Dim dest As String = OpenExam()
-            DaltaTia.APP_EXAM_IMAGE_PATH = dest & "\Data\SAMPLE101\Images\"
-            DaltaTia.APP_EXAM_SCENARIO_PATH = dest & "\Data\SAMPLE101\Scenario\"
+            OpenExam()
             DaltaTia.APP_EXAM_DESCRIPTION = DaltaTia.QueryFunctionString("SELECT Qe_Exam_Desc FROM Qe_Exam", DaltaTia.APP_CONNECTION_STRING, "Scalar")
             DaltaTia.bGradePretest = False
         End If
@@ -48,9 +46,16 @@ Public Class MainTests
     End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        For Each f As Form In New List(Of Form)(Application.OpenForms.Cast(Of Form))
-            If TypeOf f Is frmMain OrElse TypeOf f Is frmQuizzer OrElse TypeOf f Is frmLoading OrElse TypeOf f Is frmPassed Then f.Close()
-        Next
+        ' A quiz that closes opens a new dashboard, so the quizzes close first.
+        Dialogs.Answer(
+            Sub()
+                For Each f As Form In Application.OpenForms.OfType(Of frmQuizzer).ToList()
+                    f.Close()
+                Next
+                For Each f As Form In New List(Of Form)(Application.OpenForms.Cast(Of Form))
+                    If TypeOf f Is frmMain OrElse TypeOf f Is frmLoading OrElse TypeOf f Is frmPassed Then f.Close()
+                Next
+            End Sub)
         DaltaTia.APP_CURRENT_TEST_MODE = DaltaTia.ExamModes.Home
     End Sub
 

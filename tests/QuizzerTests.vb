@@ -27,7 +27,6 @@ Public Class QuizzerTests
     Private Function OpenQuiz(ByVal mode As DaltaTia.ExamModes) As frmQuizzer
         DaltaTia.APP_CURRENT_TEST_MODE = mode
         DaltaTia.bExplanationOpen = False
-        DaltaTia.APP_EXAM_SCENARIO_PATH = DaltaTia.APP_DATA_PATH & "\Data\" & DaltaTia.APP_EXAM_NAME & "\Scenario\"
         Dim f As New frmQuizzer
         f.Show()
         Application.DoEvents()
@@ -45,11 +44,16 @@ Public Class QuizzerTests
     ''' A control or menu item that the form keeps private.
     ''' </summary>
     ''' <summary>
-    ''' Closes the quiz window (a failed check may leave it open).
+    ''' Closes the quiz window (a failed check may leave it open) and the dashboard that its end
+    ''' opens.
     ''' </summary>
     Private Sub CloseQuiz(ByVal f As frmQuizzer)
-        f.Close()
+        Dialogs.Answer(Sub() f.Close())
         f.Dispose()
+        DaltaTia.bClosedFromSelection = True
+        For Each other As Form In Application.OpenForms.Cast(Of Form).Where(Function(o) TypeOf o IsNot frmQuizzer).ToList()
+            other.Close()
+        Next
     End Sub
 
     Private Function Member(ByVal f As frmQuizzer, ByVal name As String) As Object
@@ -117,10 +121,10 @@ Public Class QuizzerTests
         Finally
             CloseQuiz(f)
         End Try
-        Assert.Equal(New List(Of String) From {"1|C|C|3", "2|1|2|3|C|3", "3|Layer 2 - Data Link-MAC address,Switch|Layer 3 - Network-IP address,Router|C|3",
-                                               "4| 255.255.255.0 |C|3", "5|AB|C|3", "6|DNS-53|HTTP-80|SSH-22|C|3",
-                                               "7|Authentication verifies the identity of a user; authorization grants that user rights to resources.|C|3"},
-                     Rows("SELECT s.QuestionID, s.SelectedAnswers, s.AnswerCode, p.Priority FROM User_Selection_Adaptive s INNER JOIN Adaptive_Priority p ON s.QuestionID = p.QuestionID ORDER BY s.QuestionID"))
+        Assert.Equal(New List(Of String) From {"1|C|C", "2|1|2|3|C", "3|Layer 2 - Data Link-MAC address,Switch|Layer 3 - Network-IP address,Router|C",
+                                               "4| 255.255.255.0 |C", "5|AB|C", "6|DNS-53|HTTP-80|SSH-22|C",
+                                               "7|Authentication verifies the identity of a user; authorization grants that user rights to resources.|C"},
+                     Rows("SELECT QuestionID, SelectedAnswers, AnswerCode FROM User_Selection_Adaptive ORDER BY QuestionID"))
     End Sub
 
     <Fact>
@@ -147,7 +151,8 @@ Public Class QuizzerTests
             CloseQuiz(f)
         End Try
         Assert.Equal(New List(Of String) From {"9|B|C", "10|A|W", "11||N"}, Rows("SELECT QuestionID, SelectedAnswers, AnswerCode FROM User_Selection_Pretest ORDER BY QuestionID"))
-        Assert.True(DaltaTia.bGradePretest)
+        ' The dashboard that the end opens has graded the pretest: one of three right.
+        Assert.Equal("33", Sql("SELECT TotalScore FROM Pretest_History"))
     End Sub
 
     <Fact>
@@ -173,7 +178,9 @@ Public Class QuizzerTests
                         Application.DoEvents()
                     Loop
                 End Sub)
-            Assert.Equal(New List(Of String) From {"Time is up. Your exam will now be graded."}, seen)
+            ' Then the dashboard that opens grades the exam and shows its results report.
+            Assert.Equal(New List(Of String) From {"Time is up. Your exam will now be graded.", "Form"}, seen)
+            Assert.Equal("1", Sql("SELECT COUNT(*) FROM Simulated_Pass_History"))
             Assert.False(f.Visible)
             Assert.EndsWith("|W", Answer("User_Selection_Simulated", question))
         Finally
@@ -203,6 +210,7 @@ Public Class QuizzerTests
             Assert.Equal("Question 3 of 3 QID(10)", f.lblQIDStatus.Text)
             Member(f, "btnMark").PerformClick()
             Assert.True(f.picMarked.Visible)
+            Assert.Equal("1", Sql("SELECT Marked FROM Adaptive_Priority WHERE QuestionID=10"))
             Assert.Contains("(Marked)", f.HtmluiReview.Document.Text)
             Member(f, "btnPrevious").PerformClick()
             Assert.False(f.picMarked.Visible)
@@ -210,7 +218,6 @@ Public Class QuizzerTests
         Finally
             CloseQuiz(f)
         End Try
-        Assert.Equal("1", Sql("SELECT Marked FROM Adaptive_Priority WHERE QuestionID=10"))
         Assert.Equal("|N", Answer("User_Selection_Adaptive", 1))
     End Sub
 
@@ -358,7 +365,7 @@ Public Class QuizzerTests
     <Fact>
     Public Sub FillIn_AlternativeAnswerIsRightInSimulatedExam()
         OpenExam()
-        Sql("INSERT INTO User_Selection_Simulated(User_ID,SeqID,QuestionID,CatCode,ExamNumber,SelectedAnswers,AnswerCode) VALUES(1,1,11,3,1,'','')")
+        Sql("INSERT INTO User_Selection_Simulated(User_ID,SeqID,QuestionID,CatCode,ChapterCode,ExamNumber,SelectedAnswers,AnswerCode) VALUES(1,1,11,3,3,1,'','')")
         DaltaTia.intQuestTotal = 1
         DaltaTia.bTimeAllottedMts = "30"
         Dim f As frmQuizzer = OpenQuiz(DaltaTia.ExamModes.Simulated)

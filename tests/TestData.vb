@@ -37,6 +37,8 @@ Friend Module TestData
         DaltaTia.intCurrentUserID = 1
         DaltaTia.APP_EXAM_NAME = exam
         DaltaTia.APP_EXAM_PATH = dest & "\Data\" & exam & "\" & exam & ".qzr"
+        DaltaTia.APP_EXAM_IMAGE_PATH = dest & "\Data\" & exam & "\Images\"
+        DaltaTia.APP_EXAM_SCENARIO_PATH = dest & "\Data\" & exam & "\Scenario\"
         DaltaTia.APP_CONNECTION_STRING = clsresources.GetStringResource("AldaLin.StringsVariablesAndMessageBoxes", "APP_CONNECTION_STRING").Replace("Data Source=", "Data Source=" & DaltaTia.APP_EXAM_PATH)
         DaltaTia.APP_PRODUCT_ID = DaltaTia.QueryFunctionString("SELECT Qe_ProductId FROM Qe_Exam", DaltaTia.APP_CONNECTION_STRING, "Scalar")
         Return dest
