@@ -206,32 +206,6 @@ Public Class MainTests
     End Sub
 
     ''' <summary>
-    ''' Runs an action that opens modal windows; for each one, records what the probe reads while
-    ''' it is up, then closes it.
-    ''' </summary>
-    Private Function WhileModal(ByVal action As Action, ByVal probe As Func(Of Form, String)) As List(Of String)
-        Dim seen As New List(Of String)
-        Dim timer As New Timer With {.Interval = 50}
-        AddHandler timer.Tick,
-            Sub()
-                For Each f As Form In New List(Of Form)(Application.OpenForms.Cast(Of Form))
-                    If f.Modal AndAlso f.Visible Then
-                        seen.Add(probe(f))
-                        f.Close()
-                    End If
-                Next
-            End Sub
-        timer.Start()
-        Try
-            action()
-        Finally
-            timer.Stop()
-            timer.Dispose()
-        End Try
-        Return seen
-    End Function
-
-    ''' <summary>
     ''' Starts simulated exam #1 from the panel, answers it as frmQuizzer's UpdateGradeSimulated
     ''' records answers, and comes back to frmMain, returning the results report's score label.
     ''' </summary>
@@ -253,11 +227,12 @@ Public Class MainTests
             Sql("UPDATE User_Selection_Simulated SET SelectedAnswers = '1', AnswerCode = '" & codes(i) & "'  WHERE QuestionID = " & (12 + i))
         Next
         Dim report As XtraReport1 = Nothing
-        Dim shown As List(Of String) = WhileModal(Sub() OpenMain(DaltaTia.ExamModes.Simulated, True),
-                                                  Function(f)
-                                                      report = TryCast(f.Tag, XtraReport1)
-                                                      Return f.Name
-                                                  End Function)
+        Dim shown As List(Of String) = Dialogs.Answer(Sub() OpenMain(DaltaTia.ExamModes.Simulated, True), "OK",
+                                                      Function(f)
+                                                          report = TryCast(f.Tag, XtraReport1)
+                                                          f.Close()
+                                                          Return f.Name
+                                                      End Function)
         Assert.Equal(New List(Of String) From {"ReportPreview"}, shown)
         Assert.True(main.Visible)
         Return report.lblScore
@@ -278,7 +253,11 @@ Public Class MainTests
         Assert.True(File.Exists(DaltaTia.APP_DATA_PATH & "/EngineFiles/HTML/SimChart/1/1.png"))
 
         ' Print shows the page with its header filled in, then puts the page back.
-        Dim printed As List(Of String) = WhileModal(Sub() Handler("btnPrintSim_Click"), Function(f) f.GetType().Name & ": " & main.htmlui_SimulatedResults.Text)
+        Dim printed As List(Of String) = Dialogs.Answer(Sub() Handler("btnPrintSim_Click"), "OK",
+                                                        Function(f)
+                                                            f.Close()
+                                                            Return f.GetType().Name & ": " & main.htmlui_SimulatedResults.Text
+                                                        End Function)
         Assert.Single(printed)
         Assert.StartsWith("PrintPreviewDialog", printed(0))
         Assert.Contains("Name: Ann Lee (ann)", printed(0))

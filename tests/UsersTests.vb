@@ -77,29 +77,12 @@ Public Class UsersTests
     ''' message boxes with OK; returns the message boxes' texts.
     ''' </summary>
     Private Shared Function TypingPassword(ByVal password As String, ByVal action As Action) As List(Of String)
-        Dim seen As New List(Of String)
-        Dim textField As FieldInfo = GetType(MessageBox).GetNestedType("MessageBoxForm", BindingFlags.NonPublic).GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
-        Dim timer As New System.Windows.Forms.Timer With {.Interval = 20}
-        AddHandler timer.Tick,
-            Sub()
-                For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-                    If Not f.Modal OrElse Not f.Visible Then Continue For
-                    If textField.DeclaringType.IsInstanceOfType(f) Then
-                        seen.Add(CStr(textField.GetValue(f)))
-                    Else
-                        f.Controls.OfType(Of TextBox).First().Text = password
-                    End If
-                    f.Controls.OfType(Of Button).First().PerformClick()
-                Next
-            End Sub
-        timer.Start()
-        Try
-            action()
-        Finally
-            timer.Stop()
-            timer.Dispose()
-        End Try
-        Return seen
+        Return Dialogs.Answer(action, "OK",
+            Function(prompt)
+                prompt.Controls.OfType(Of TextBox).First().Text = password
+                prompt.Controls.OfType(Of Button).First().PerformClick()
+                Return Nothing
+            End Function)
     End Function
 
     Private Function ExamLabel(ByVal slot As Integer) As Label
