@@ -87,7 +87,7 @@ Module Program
         For Each strLine As String In File.ReadAllLines(strVersionsFile)
             Dim parts() As String = strLine.Split(New Char() {" "c, vbTab}, StringSplitOptions.RemoveEmptyEntries)
             If parts.Length < 2 OrElse parts(0).StartsWith("#") OrElse parts(0) <> strName Then Continue For
-            Dim newest, asked As Version
+            Dim newest As Version = Nothing, asked As Version = Nothing
             If Not Version.TryParse(parts(1), newest) Then Return ""
             If Not Version.TryParse(strAsked, asked) Then asked = New Version(0, 0)
             If newest <= asked Then Return ""
