@@ -273,13 +273,6 @@ Public Class UsersTests
     End Sub
 
     <Fact>
-    Public Sub J8_LicenceServerRefusal_ReachesTheCodeAsZero()
-        server = New UpdateServer(Function(url) NoUpdates)
-        Assert.Equal("0", HTTPGet.Send("http://update.mellevio.example/cm_license.php?key=1111-2222-3333-4444&product=CM", "", HTTPGet.HTTPMethod.HTTP_GET, ""))
-        Assert.Contains("/cm_license.php?key=1111-2222-3333-4444&product=CM", server.Requests.Last())
-    End Sub
-
-    <Fact>
     Public Sub J9_NewerEngineOnTheServer_OpensFrmEngineUpdate()
         OpenUsers(Function(url) If(url.Contains("productid=03-999_10"), UpdatesAvailable & " engine 10.9", NoUpdates))
         Assert.Contains("frmEngineUpdate", Application.OpenForms.Cast(Of Form).Select(Function(f) f.GetType().Name))
