@@ -17,9 +17,10 @@ Public Class frmBase
     End Sub
 
     Private Sub Application_Idle(ByVal sender As Object, ByVal e As EventArgs)
-        If Application.OpenForms.Count = 0 Then
-            RemoveHandler Application.Idle, AddressOf Application_Idle
-            Application.Exit()
-        End If
+        If Application.OpenForms.Count = 0 Then Application.Exit()
+    End Sub
+
+    Private Sub frmBase_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs) Handles Me.FormClosed
+        RemoveHandler Application.Idle, AddressOf Application_Idle
     End Sub
 End Class

@@ -30,7 +30,13 @@ Public Class StartTests
     Public Sub UnhandledErrorOnTheUIThread_OpensTheCrashReportWithTheExamFolder()
         OpenExam()
         DaltaTia.FileList = ""
-        Dim shown As List(Of String) = Dialogs.Answer(Sub() CMLaunch.Application_ThreadException(Nothing, New ThreadExceptionEventArgs(New InvalidOperationException("Lost the question."))))
+        ' On a thread of its own, so that the Application.Exit which follows the report ends only
+        ' that thread's message loop.
+        Dim shown As List(Of String) = Nothing
+        Dim ui As New Thread(Sub() shown = Dialogs.Answer(Sub() CMLaunch.Application_ThreadException(Nothing, New ThreadExceptionEventArgs(New InvalidOperationException("Lost the question.")))))
+        ui.SetApartmentState(ApartmentState.STA)
+        ui.Start()
+        ui.Join()
         Assert.Equal({"frmSendFeedback"}, shown.ToArray())
         Assert.Equal("Lost the question.", DaltaTia.ErrorMessage)
         ' The exam folder's files and subfolders, each by name alone after a ";".
