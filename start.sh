@@ -14,6 +14,8 @@ if [ ! -f "$DATA/EngineFiles/DaltaTia.qzr" ] || [ ! -d "$DATA/Data" ]; then
     sh install/setup.sh "$DATA"
 fi
 
+bash printer.sh
+
 log=$(mktemp)
 mono stubs/UpdateServer/bin/Debug/net48/UpdateServer.exe 0 > "$log" 2>&1 &
 server=$!

@@ -5,13 +5,7 @@ set -u
 cd "$(dirname "$0")/.."
 dotnet build tests/AldaLin.Tests.vbproj -nologo -v q || exit 1
 [ ! -f stubs/UpdateServer/UpdateServer.vbproj ] || dotnet build stubs/UpdateServer/UpdateServer.vbproj -nologo -v q || exit 1
-# Print previews need a printer: CUPS with its PDF printer, started here when it isn't running.
-if command -v cupsd >/dev/null; then
-    pgrep -x cupsd >/dev/null || cupsd
-    for i in 1 2 3 4 5; do lpstat -r >/dev/null 2>&1 && break; sleep 1; done
-    lpstat -p PDF >/dev/null 2>&1 || lpadmin -p PDF -v cups-pdf:/ -P /usr/share/ppd/cups-pdf/CUPS-PDF_opt.ppd -E 2>/dev/null
-    lpadmin -d PDF
-fi
+bash printer.sh
 runner=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net472/xunit.console.exe)
 out=$(mktemp)
 MONO_IOMAP=all timeout 1500 xvfb-run -a -s "-screen 0 1280x1024x24" \
