@@ -74,46 +74,6 @@ Public Class MainMenusTests
         Return texts
     End Function
 
-    ''' <summary>
-    ''' Points the program's web requests at a proxy on 127.0.0.1 that answers every request with
-    ''' 200, as the update server stand-in does; Stop makes the next requests fail to connect.
-    ''' </summary>
-    Private Class LocalWeb
-        Private ReadOnly m_Listener As New Sockets.TcpListener(IPAddress.Loopback, 0)
-        Private ReadOnly m_OldProxy As IWebProxy = WebRequest.DefaultWebProxy
-
-        Public Sub New()
-            m_Listener.Start()
-            WebRequest.DefaultWebProxy = New WebProxy("http://127.0.0.1:" & CType(m_Listener.LocalEndpoint, IPEndPoint).Port & "/")
-            Dim serve As New Threading.Thread(
-                Sub()
-                    Try
-                        Do
-                            Using client As Sockets.TcpClient = m_Listener.AcceptTcpClient()
-                                Dim stream As Sockets.NetworkStream = client.GetStream()
-                                Dim buffer(4095) As Byte
-                                stream.Read(buffer, 0, buffer.Length)
-                                Dim reply As Byte() = Text.Encoding.ASCII.GetBytes("HTTP/1.0 200 OK" & vbCrLf & "Content-Length: 2" & vbCrLf & "Connection: close" & vbCrLf & vbCrLf & "OK")
-                                stream.Write(reply, 0, reply.Length)
-                            End Using
-                        Loop
-                    Catch
-                    End Try
-                End Sub)
-            serve.IsBackground = True
-            serve.Start()
-        End Sub
-
-        Public Sub [Stop]()
-            m_Listener.Stop()
-        End Sub
-
-        Public Sub Close()
-            m_Listener.Stop()
-            WebRequest.DefaultWebProxy = m_OldProxy
-        End Sub
-    End Class
-
     Public Sub Dispose() Implements IDisposable.Dispose
         DaltaTia.bClosedFromSelection = True
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
@@ -338,21 +298,25 @@ Public Class MainMenusTests
     Public Sub FileMenu_CheckForUpdates_ReportsTheVersionOrNoConnection()
         Dim main As frmMain = OpenMain()
         DaltaTia.dAppVersion = 10.3
-        Dim server As New LocalWeb
+        Dim saved As IWebProxy = WebRequest.DefaultWebProxy
+        Dim server As New UpdateServer(Function(url) "There are no updates available at this time.")
         Try
             Assert.Equal({"You are running version 10.3 no updates are available at this time."}, Dialogs.Answer(Sub() main.CheckForUpdatesToolStripMenuItem.PerformClick()).ToArray())
-            server.Stop()
+            server.Dispose()
             Assert.StartsWith("There was a problem connecting", Dialogs.Answer(Sub() main.CheckForUpdatesToolStripMenuItem.PerformClick())(0))
         Finally
-            server.Close()
+            server.Dispose()
+            WebRequest.DefaultWebProxy = saved
         End Try
     End Sub
 
     <Fact>
     Public Sub FileMenu_ChangeUser_ClosesTheExamForTheUserList()
         Dim main As frmMain = OpenMain()
-        Dim server As New LocalWeb
-        server.Stop()
+        Dim saved As IWebProxy = WebRequest.DefaultWebProxy
+        ' A server that is down: the program finds no connection.
+        Dim server As New UpdateServer(Function(url) "")
+        server.Dispose()
         Try
             Dialogs.Answer(Sub() main.ChangeUserToolStripMenuItem.PerformClick())
             Assert.True(main.IsDisposed)
@@ -367,7 +331,7 @@ Public Class MainMenusTests
             Assert.True(users.pnlExam.Visible)
             Assert.Equal(DaltaTia.ExamModes.Home, DaltaTia.APP_CURRENT_TEST_MODE)
         Finally
-            server.Close()
+            WebRequest.DefaultWebProxy = saved
         End Try
     End Sub
 End Class
