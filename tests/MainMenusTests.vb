@@ -16,7 +16,6 @@ Public Class MainMenusTests
         Dim dest As String = OpenExam(exam)
         Sql("ALTER TABLE tblCCNA_Selection ADD ProductID VARCHAR(50)")
         DaltaTia.APP_CCNA_CONNECTION_STRING = If(exam = "CCNA802", "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & dest & "\Data\" & exam & "\ccna_802_labs.qcs;User ID =Admin;Jet OLEDB:Database Password=<DB_PASSWORD>;", "")
-        DaltaTia.APP_EXAM_DESCRIPTION = DaltaTia.QueryFunctionString("SELECT Qe_Exam_Desc FROM Qe_Exam", DaltaTia.APP_CONNECTION_STRING, "Scalar")
         DaltaTia.APP_PRODUCT_VERSION = DaltaTia.QueryFunctionString("SELECT Qe_Version_no FROM Qe_Exam", DaltaTia.APP_CONNECTION_STRING, "Scalar")
         DaltaTia.APP_CURRENT_TEST_MODE = DaltaTia.ExamModes.Home
         DaltaTia.bGradePretest = False

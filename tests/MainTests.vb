@@ -20,7 +20,6 @@ Public Class MainTests
     Private Function OpenMain(ByVal mode As DaltaTia.ExamModes, Optional ByVal opened As Boolean = False) As frmMain
         If Not opened Then
             OpenExam()
-            DaltaTia.APP_EXAM_DESCRIPTION = DaltaTia.QueryFunctionString("SELECT Qe_Exam_Desc FROM Qe_Exam", DaltaTia.APP_CONNECTION_STRING, "Scalar")
             DaltaTia.bGradePretest = False
         End If
         DaltaTia.bClosedFromSelection = True
