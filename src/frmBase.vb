@@ -9,6 +9,9 @@ Public Class frmBase
     Protected Overrides Sub SetVisibleCore(ByVal value As Boolean)
         If Not IsHandleCreated Then
             CreateHandle()
+            ' Loads the form, as showing it would, without showing it: Mono's message loop runs
+            ' the program's timers only once its main form is loaded.
+            OnCreateControl()
             Dim frmUsers As New frmUsers
             frmUsers.Show()
             AddHandler Application.Idle, AddressOf Application_Idle
@@ -17,10 +20,12 @@ Public Class frmBase
     End Sub
 
     Private Sub Application_Idle(ByVal sender As Object, ByVal e As EventArgs)
-        If Application.OpenForms.Count = 0 Then Application.Exit()
+        ' Once loaded, this form is one of the open forms; when it is the only one, none is left.
+        If Application.OpenForms.Count = 1 Then Application.Exit()
     End Sub
 
-    Private Sub frmBase_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs) Handles Me.FormClosed
+    ' Disposed, not FormClosed: Mono's Application.Exit closes the forms without their closing events.
+    Private Sub frmBase_Disposed(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Disposed
         RemoveHandler Application.Idle, AddressOf Application_Idle
     End Sub
 End Class

@@ -1,4 +1,5 @@
 Imports System.Reflection
+Imports System.Threading
 Imports System.Drawing
 
 ''' <summary>
@@ -161,31 +162,53 @@ Public Class QuizzerTests
         DaltaTia.CreateNewXXXSimulatedExam(4, 1)
         DaltaTia.intQuestTotal = 3
         DaltaTia.bTimeAllottedMts = "1"
-        Dim f As frmQuizzer = OpenQuiz(DaltaTia.ExamModes.Simulated)
-        Try
-            Dim stopAt As DateTime = Now.AddSeconds(1.5)
-            Do While Now < stopAt
-                Application.DoEvents()
-            Loop
-            Assert.Equal("0:59", f.AquaGauge1.lblTime.Text)
-            Dim question As Integer = DaltaTia.intQuestCode
-            f.RadioButtonA.Checked = True
-            GetType(frmQuizzer).GetField("nSecondsCount", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(f, 1)
-            Dim seen As List(Of String) = Dialogs.Answer(
-                Sub()
-                    Dim giveUp As DateTime = Now.AddSeconds(5)
-                    Do While f.Visible AndAlso Now < giveUp
-                        Application.DoEvents()
-                    Loop
-                End Sub)
-            ' Then the dashboard that opens grades the exam and shows its results report.
-            Assert.Equal(New List(Of String) From {"Time is up. Your exam will now be graded.", "Form"}, seen)
-            Assert.Equal("1", Sql("SELECT COUNT(*) FROM Simulated_Pass_History"))
-            Assert.False(f.Visible)
-            Assert.EndsWith("|W", Answer("User_Selection_Simulated", question))
-        Finally
-            CloseQuiz(f)
-        End Try
+        ' The program's own message loop, which calls no DoEvents: frmBase run as CMLaunch runs it,
+        ' on a UI thread of its own. When the loop is first idle, the quiz opens in place of the
+        ' frmUsers that frmBase opened; when it is idle again with the quiz gone and no modal
+        ' window open, the dashboard that the quiz's end opened is closed, the last window.
+        Dim f As frmQuizzer = Nothing
+        Dim question As Integer
+        Dim closed As Boolean
+        Dim onIdle As EventHandler =
+            Sub()
+                If f Is Nothing Then
+                    DaltaTia.bClosedFromSelection = True
+                    Application.OpenForms.OfType(Of frmUsers).Single().Close()
+                    DaltaTia.APP_CURRENT_TEST_MODE = DaltaTia.ExamModes.Simulated
+                    Dim quiz As New frmQuizzer
+                    quiz.Show()
+                    question = DaltaTia.intQuestCode
+                    quiz.RadioButtonA.Checked = True
+                    f = quiz
+                ElseIf f.IsDisposed AndAlso Not closed AndAlso Not Application.OpenForms.Cast(Of Form).Any(Function(o) o.Modal) Then
+                    closed = True
+                    Application.OpenForms.OfType(Of frmMain).Single().Close()
+                End If
+            End Sub
+        Dim seen As List(Of String) = Nothing
+        Dim ui As New Thread(
+            Sub()
+                AddHandler Application.Idle, onIdle
+                seen = Dialogs.Answer(Sub() Application.Run(New frmBase))
+                RemoveHandler Application.Idle, onIdle
+            End Sub)
+        ui.SetApartmentState(ApartmentState.STA)
+        ui.IsBackground = True
+        WithUpdateServer("",
+            Sub()
+                ui.Start()
+                Do While f Is Nothing AndAlso ui.IsAlive
+                    Thread.Sleep(20)
+                Loop
+            End Sub)
+        Thread.Sleep(1500)
+        Assert.Equal("0:59", f.Invoke(New Func(Of String)(Function() f.AquaGauge1.lblTime.Text)))
+        GetType(frmQuizzer).GetField("nSecondsCount", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(f, 1)
+        Assert.True(ui.Join(20000))
+        ' The dashboard that the end opened graded the exam and showed its results report.
+        Assert.Equal(New List(Of String) From {"Time is up. Your exam will now be graded.", "Form"}, seen)
+        Assert.Equal("1", Sql("SELECT COUNT(*) FROM Simulated_Pass_History"))
+        Assert.EndsWith("|W", Answer("User_Selection_Simulated", question))
     End Sub
 
     <Fact>
