@@ -20,8 +20,12 @@ Public Class frmBase
     End Sub
 
     Private Sub Application_Idle(ByVal sender As Object, ByVal e As EventArgs)
-        ' Once loaded, this form is one of the open forms; when it is the only one, none is left.
-        If Application.OpenForms.Count = 1 Then Application.Exit()
+        ' Open forms that are not shown are no windows: this one, and the printing-status forms
+        ' that Mono keeps open, hidden, after a print.
+        For Each frm As Form In Application.OpenForms
+            If frm.Visible Then Exit Sub
+        Next
+        Application.Exit()
     End Sub
 
     ' Disposed, not FormClosed: Mono's Application.Exit closes the forms without their closing events.

@@ -186,10 +186,11 @@ Public Class QuizzerTests
                 End If
             End Sub
         Dim seen As List(Of String) = Nothing
+        Dim base As New frmBase
         Dim ui As New Thread(
             Sub()
                 AddHandler Application.Idle, onIdle
-                seen = Dialogs.Answer(Sub() Application.Run(New frmBase))
+                seen = Dialogs.Answer(Sub() Application.Run(base))
                 RemoveHandler Application.Idle, onIdle
             End Sub)
         ui.SetApartmentState(ApartmentState.STA)
@@ -201,10 +202,14 @@ Public Class QuizzerTests
                     Thread.Sleep(20)
                 Loop
             End Sub)
-        Thread.Sleep(1500)
-        Assert.Equal("0:59", f.Invoke(New Func(Of String)(Function() f.AquaGauge1.lblTime.Text)))
-        GetType(frmQuizzer).GetField("nSecondsCount", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(f, 1)
-        Assert.True(ui.Join(20000))
+        Try
+            Thread.Sleep(1500)
+            Assert.Equal("0:59", f.Invoke(New Func(Of String)(Function() f.AquaGauge1.lblTime.Text)))
+            f.Invoke(New MethodInvoker(Sub() GetType(frmQuizzer).GetField("nSecondsCount", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(f, 1)))
+            Assert.True(ui.Join(20000))
+        Finally
+            If ui.IsAlive Then base.Invoke(New MethodInvoker(AddressOf Application.Exit))
+        End Try
         ' The dashboard that the end opened graded the exam and showed its results report.
         Assert.Equal(New List(Of String) From {"Time is up. Your exam will now be graded.", "Form"}, seen)
         Assert.Equal("1", Sql("SELECT COUNT(*) FROM Simulated_Pass_History"))

@@ -30,10 +30,15 @@ Public Class StartTests
     Public Sub UnhandledErrorOnTheUIThread_OpensTheCrashReportWithTheExamFolder()
         OpenExam()
         DaltaTia.FileList = ""
-        ' On a thread of its own, so that the Application.Exit which follows the report ends only
-        ' that thread's message loop.
+        ' On a thread of its own whose message loop has a main form, as frmBase is in the program,
+        ' so that the Application.Exit which follows the report ends only that thread's loop.
         Dim shown As List(Of String) = Nothing
-        Dim ui As New Thread(Sub() shown = Dialogs.Answer(Sub() CMLaunch.Application_ThreadException(Nothing, New ThreadExceptionEventArgs(New InvalidOperationException("Lost the question.")))))
+        Dim ui As New Thread(
+            Sub()
+                Dim host As New Form
+                AddHandler host.Shown, Sub() shown = Dialogs.Answer(Sub() CMLaunch.Application_ThreadException(Nothing, New ThreadExceptionEventArgs(New InvalidOperationException("Lost the question."))))
+                Application.Run(host)
+            End Sub)
         ui.SetApartmentState(ApartmentState.STA)
         ui.Start()
         ui.Join()
