@@ -19,7 +19,8 @@ CREATE TABLE Qe_Category (
   Qc_Perc_Of_Questions INTEGER DEFAULT 0
 );
 
--- Chapter codes are unique over the whole exam (the code looks them up without the category).
+-- Chapter codes, like question codes, are unique over all installed exams (the code looks them
+-- up without the category or the product).
 CREATE TABLE Qe_Chapters (
   Qc_CatCode INTEGER,
   Qc_ChapterCode INTEGER,

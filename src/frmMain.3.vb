@@ -54,8 +54,9 @@ Partial Public Class frmMain
         Dim strstmt As String
         ' Pass_Score divides by intTotalAdaptive, the count of every non-xxx question, not by
         ' intTotalAdaptiveQuestions; 12 correct over 40 gives 30. If intTotalAdaptive is 0 the
-        ' quotient is not finite and CInt throws, so GetTotalAdaptive must run first.
-        strstmt = "UPDATE Adaptive_Pass_History SET TotalAdaptive=" & intTotalAdaptiveQuestions & ", Pass_Score=" & CInt((intCorrectForHistory / intTotalAdaptive) * 100) & ", Pass_Correct=" & intCorrectForHistory & ", Pass_Wrong=" & intWrongForHistory & ", Pass_NoAnswer=" & intNotAnsweredForHistory & " WHERE User_ID= " & intCurrentUserID & " AND ProductID='" & APP_PRODUCT_ID & "' AND CurrentPass=" & intCurrentPass
+        ' quotient is not finite and CInt throws, so GetTotalAdaptive must run first. The pass
+        ' counts as taken, which the historical analysis asks for, once a question is answered.
+        strstmt = "UPDATE Adaptive_Pass_History SET TotalAdaptive=" & intTotalAdaptiveQuestions & ", Pass_Score=" & CInt((intCorrectForHistory / intTotalAdaptive) * 100) & ", Pass_Correct=" & intCorrectForHistory & ", Pass_Wrong=" & intWrongForHistory & ", Pass_NoAnswer=" & intNotAnsweredForHistory & ", Taken=" & IIf(intNotAnsweredForHistory < intTotalAdaptiveQuestions, 1, 0) & " WHERE User_ID= " & intCurrentUserID & " AND ProductID='" & APP_PRODUCT_ID & "' AND CurrentPass=" & intCurrentPass
         QueryFunctionString(strstmt, APP_DALTATIA_STRING, "NonQuery")
     End Sub
 

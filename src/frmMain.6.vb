@@ -96,12 +96,12 @@ Partial Public Class frmMain
                         rstAdaptiveSelect.Close()
 
                     End If
-                    ' Children are taken whenever the category is checked, without looking at each
-                    ' chapter node's own Checked state. This block runs even when the category's
-                    ' own tag held a "-".
+                    ' Only the checked chapters of the category are taken, as GetAdaptiveCount
+                    ' counts them. This block runs even when the category's own tag held a "-".
                     If exTree_Adaptive.Nodes(0).Nodes(enumCatCount).Nodes.Count > 0 Then
                         For enumChildCount = 0 To exTree_Adaptive.Nodes(0).Nodes(enumCatCount).Nodes.Count - 1
                             Application.DoEvents()
+                            If Not exTree_Adaptive.Nodes(0).Nodes(enumCatCount).Nodes(enumChildCount).Checked Then Continue For
                             strChapFilter = exTree_Adaptive.Nodes(0).Nodes(enumCatCount).Nodes(enumChildCount).Tag
                             ' The chapter code is the text after the first "-", so a tag of "3-12"
                             ' gives 12. A tag with no "-" yields the whole tag, since IndexOf

@@ -57,7 +57,7 @@ Public Class frmRouter
                     strQuery = "SELECT Count(*) FROM tblCCNA_Selection WHERE LID= " & intLabCommandID & " AND User_ID= " & intCurrentUserID & " AND ProductID='" & APP_PRODUCT_ID & "'"
                     ' Keeps one completion row per lab, user and product: update it if it exists,
                     ' otherwise insert it.
-                    If QueryFunctionInt32(strQuery, APP_DALTATIA_STRING, "NonQuery") > 0 Then
+                    If QueryFunctionInt32(strQuery, APP_DALTATIA_STRING, "Scalar") > 0 Then
                         strSQLs = "UPDATE tblCCNA_Selection SET Complete=1 WHERE LID= " & intLabCommandID & " AND User_ID= " & intCurrentUserID & " AND ProductID='" & APP_PRODUCT_ID & "'"
                         QueryFunctionString(strSQLs, APP_DALTATIA_STRING, "NonQuery")
                     Else
@@ -121,7 +121,7 @@ Public Class frmRouter
                         Dim strSQLs As String
                         Dim strQuery As String
                         strQuery = "SELECT Count(*) FROM tblCCNA_Selection WHERE LID= " & intLabCommandID & " AND User_ID= " & intCurrentUserID & " AND ProductID='" & APP_PRODUCT_ID & "'"
-                        If QueryFunctionInt32(strQuery, APP_DALTATIA_STRING, "NonQuery") > 0 Then
+                        If QueryFunctionInt32(strQuery, APP_DALTATIA_STRING, "Scalar") > 0 Then
                             strSQLs = "UPDATE tblCCNA_Selection SET Complete=1 WHERE LID= " & intLabCommandID & " AND User_ID= " & intCurrentUserID & " AND ProductID='" & APP_PRODUCT_ID & "'"
                             QueryFunctionString(strSQLs, APP_DALTATIA_STRING, "NonQuery")
                         Else

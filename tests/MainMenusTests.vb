@@ -163,6 +163,28 @@ Public Class MainMenusTests
         Assert.True(back.Visible)
         Assert.True(back.treeCCNA.Nodes(0).Nodes(0).Checked)
         Assert.False(back.treeCCNA.Nodes(0).Nodes(1).Checked)
+
+        ' Done again, the lab keeps its one completion row.
+        Click(Member(Of Control)(back, "btnBeginCCNASimulation"))
+        shell = Member(Of UILibrary.ShellControl)(OpenForm(Of frmRouter)(), "shellControl1")
+        shell.SendCommand()
+        For Each line As String In {"enable", "configure terminal", "hostname R1", "end"}
+            Type(shell, line)
+        Next
+        Assert.Equal({"1|1|1|S9-802"}, Rows("SELECT LID, User_ID, Complete, ProductID FROM tblCCNA_Selection").ToArray())
+    End Sub
+
+    <Fact>
+    Public Sub AdaptiveDrill_AfterTheOtherExam_TakesOnlyThisExamsQuestions()
+        ' The user opens the lab exam first, which lays out its drill, then the other sample.
+        OpenMain("CCNA802").Dispose()
+        UseExam(DaltaTia.APP_DATA_PATH, "SAMPLE101")
+        DaltaTia.APP_CURRENT_TEST_MODE = DaltaTia.ExamModes.Adaptive
+        Dim main As New frmMain
+        main.Show()
+        Assert.Equal("8", main.lblAdaptiveCount.Text)
+        Dialogs.Answer(Sub() Click(Member(Of Control)(main, "btnBeginAdaptive")))
+        Assert.Equal("1,2,3,4,5,6,7,8", String.Join(",", Rows("SELECT QuestionID FROM User_Selection_Adaptive ORDER BY QuestionID")))
     End Sub
 
     <Fact>
@@ -195,11 +217,13 @@ Public Class MainMenusTests
 
     <Fact>
     Public Sub HistoricalAnalysis_ShowsThisUsersPasses()
-        Dim main As frmMain = OpenMain(history:=Sub()
-                                                     Sql("INSERT INTO Adaptive_Pass_History(User_ID,ProductID,CurrentPass,Taken,Pass_Score) VALUES(1,'S9-101',1,1,80)")
-                                                     Sql("INSERT INTO Adaptive_Priority(User_ID,ProductID,QuestionID,CatCode,ChapterCode,Priority) VALUES(1,'S9-101',1,1,1,3)")
-                                                 End Sub)
-        Click(Member(Of Control)(main, "btnAdaptive"))
+        ' A drill begun from the dashboard, one question answered right as the quiz records it;
+        ' the dashboard that the quiz's end opens grades the pass.
+        Dim main As frmMain = OpenMain()
+        Dialogs.Answer(Sub() Click(Member(Of Control)(main, "btnBeginAdaptive")))
+        Sql("UPDATE Adaptive_Priority SET Priority=3, SortingFix='3-1' WHERE QuestionID=1")
+        main = New frmMain
+        main.Show()
         Dim button As Control = Member(Of Control)(main, "btnPrintHistAnal")
         Assert.True(button.Visible)
         Dim texts As List(Of String) = Previews(Sub() Click(button))

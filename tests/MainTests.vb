@@ -132,6 +132,16 @@ Public Class MainTests
     End Sub
 
     <Fact>
+    Public Sub Adaptive_UncheckedChapter_StaysOutOfTheDrill()
+        OpenMain(DaltaTia.ExamModes.Adaptive)
+        main.exTree_Adaptive.Nodes(0).Nodes(0).Nodes(0).Checked = False   ' The OSI Model: 1, 2 and 3
+        Handler("exTree_Adaptive_Click")
+        Assert.Equal("5", main.lblAdaptiveCount.Text)
+        Dialogs.Answer(Sub() Handler("btnBeginAdaptive_Click"))
+        Assert.Equal("4,5,6,7,8", String.Join(",", Rows("SELECT QuestionID FROM User_Selection_Adaptive ORDER BY QuestionID")))
+    End Sub
+
+    <Fact>
     Public Sub Adaptive_AdvancedFilters_PickMissedQuestionsOrMatchingWords()
         OpenMain(DaltaTia.ExamModes.Adaptive)
         Sql("UPDATE Adaptive_Priority SET SortingFix = '2-1', Priority = 2 WHERE QuestionID = 1 AND User_ID=1")

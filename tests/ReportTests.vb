@@ -174,7 +174,7 @@ Public Class ReportTests
     Private Shared Sub AddNotes()
         Sql("INSERT INTO User_Notes(User_ID,Product_ID,Question_ID,Question_Desc,Cat_Description,Notes) VALUES(1,'S9-101',1,'Which OSI layer routes?','Network Fundamentals','Layer 3')")
         Sql("INSERT INTO User_Notes(User_ID,Product_ID,Question_ID,Question_Desc,Cat_Description,Notes) VALUES(1,'S9-101',6,'Match each protocol','Network Security','SSH is 22')")
-        Sql("INSERT INTO User_Notes(User_ID,Product_ID,Question_ID,Question_Desc,Cat_Description,Notes) VALUES(1,'S9-802',1,'Other exam','Routing','Not this one')")
+        Sql("INSERT INTO User_Notes(User_ID,Product_ID,Question_ID,Question_Desc,Cat_Description,Notes) VALUES(1,'S9-802',101,'Other exam','Routing','Not this one')")
     End Sub
 
     <Fact>

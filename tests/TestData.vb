@@ -35,6 +35,15 @@ Friend Module TestData
         Dim dest As String = NewDataFolder()
         Sql("INSERT INTO User_RegData(User_FirstName,User_LastName,User_Name,User_Password) VALUES('Ann','Lee','ann','')")
         DaltaTia.intCurrentUserID = 1
+        UseExam(dest, exam)
+        Return dest
+    End Function
+
+    ''' <summary>
+    ''' Points the program's globals at an installed exam of the data folder, as frmUsers does
+    ''' when it opens one.
+    ''' </summary>
+    Friend Sub UseExam(ByVal dest As String, ByVal exam As String)
         DaltaTia.APP_EXAM_NAME = exam
         DaltaTia.APP_EXAM_PATH = dest & "\Data\" & exam & "\" & exam & ".qzr"
         DaltaTia.APP_EXAM_IMAGE_PATH = dest & "\Data\" & exam & "\Images\"
@@ -42,8 +51,7 @@ Friend Module TestData
         DaltaTia.APP_CONNECTION_STRING = clsresources.GetStringResource("AldaLin.StringsVariablesAndMessageBoxes", "APP_CONNECTION_STRING").Replace("Data Source=", "Data Source=" & DaltaTia.APP_EXAM_PATH)
         DaltaTia.APP_PRODUCT_ID = DaltaTia.QueryFunctionString("SELECT Qe_ProductId FROM Qe_Exam", DaltaTia.APP_CONNECTION_STRING, "Scalar")
         DaltaTia.APP_EXAM_DESCRIPTION = DaltaTia.QueryFunctionString("SELECT Qe_Exam_Desc FROM Qe_Exam", DaltaTia.APP_CONNECTION_STRING, "Scalar")
-        Return dest
-    End Function
+    End Sub
 
     ''' <summary>
     ''' Runs a statement on the user database.
