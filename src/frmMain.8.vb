@@ -488,7 +488,11 @@ Partial Public Class frmMain
     Private Sub HelpToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HelpToolStripMenuItem.Click
 
         'OPEN HELP FILE
-        Process.Start(APP_DATA_PATH & "\EngineFiles\MelleVioDaltaTia.chm")
+        Try
+            Process.Start(APP_DATA_PATH & "\EngineFiles\MelleVioDaltaTia.chm")
+        Catch
+            MessageBox.Show("The help file could not be opened.")
+        End Try
     End Sub
 
     Private Sub AboutToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutToolStripMenuItem.Click

@@ -692,7 +692,11 @@ Partial Public Class frmQuizzer
     End Sub
 
     Private Sub helpToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles helpToolStripMenuItem.Click, FeatureTourToolStripMenuItem.Click
-        Process.Start(APP_DATA_PATH & "\EngineFiles\MelleVioDaltaTia.chm")
+        Try
+            Process.Start(APP_DATA_PATH & "\EngineFiles\MelleVioDaltaTia.chm")
+        Catch
+            MessageBox.Show("The help file could not be opened.")
+        End Try
     End Sub
 
     Private Sub aboutToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles aboutToolStripMenuItem.Click

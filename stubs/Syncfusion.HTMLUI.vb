@@ -326,6 +326,9 @@ Namespace Syncfusion.Windows.Forms.HTMLUI
             ' A page is black on white unless the code says otherwise, whatever its parent's colours.
             ForeColor = Color.Black
             m_Document = New HTMLUIDocument("", Me)
+            ' As the HTML view does, the page takes the focus when it is clicked, and with it the keys.
+            SetStyle(ControlStyles.Selectable, True)
+            AddHandler MouseDown, Sub() Focus()
         End Sub
 
         Public Property EnableMultithreading() As Boolean
@@ -488,6 +491,7 @@ Namespace Syncfusion.Windows.Forms.HTMLUI
             End If
             links.Clear()
             hrefs.Clear()
+            AddHandler label.MouseDown, Sub() Focus()
             label.AutoSize = False
             label.UseMnemonic = False
             label.BackColor = Color.Transparent

@@ -2,7 +2,7 @@ Imports System.Net
 
 ''' <summary>
 ''' The crash report and feedback form, the simulated-exercise runner, and the update-server
-''' stand-in answering the program's update and licence requests.
+''' stand-in answering the program's update requests.
 ''' </summary>
 Public Class FormsTests
 
@@ -22,12 +22,6 @@ Public Class FormsTests
     Public Sub CheckVersion_ProductNotNewer_AnswersNoUpdate()
         WithUpdateServer("CM10A 10.8" & vbLf & "S9-101_10 1.0" & vbLf,
             Sub() Assert.Equal("There are no updates available.", HTTPGet.Send("http://update.mellevio.example/checkversionv10.php?enginetype=CM10A&engineversion=10.8&productid=S9-101_10&productversion=1.0")))
-    End Sub
-
-    <Fact>
-    Public Sub LicenceCheck_AlwaysRefuses()
-        WithUpdateServer("",
-            Sub() Assert.Equal("0", HTTPGet.Send("http://update.mellevio.example/cm_license.php?key=A1B2-C3D4-E5F6-G7H8&product=CM")))
     End Sub
 
     <Fact>

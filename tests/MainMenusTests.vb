@@ -81,7 +81,7 @@ Public Class MainMenusTests
         Next
     End Sub
 
-    '======================== J16 simulated exercises ========================
+    '======================== simulated exercises ========================
 
     <Fact>
     Public Sub SimulatedExercise_RunsFromTheList_MarksItsStatus_F12ResetsEveryStatus()
@@ -127,7 +127,7 @@ Public Class MainMenusTests
         Assert.Equal("C,I,I,I,I,I", String.Join(",", doc.SelectNodes("//Status").Cast(Of XmlNode).Select(Function(n) n.InnerText)))
     End Sub
 
-    '======================== J17 router labs ========================
+    '======================== router labs ========================
 
     <Fact>
     Public Sub RouterLab_TypedToCompletion_IsSavedAndCheckedInTheLabTree()
@@ -213,7 +213,7 @@ Public Class MainMenusTests
         Assert.True(OpenForm(Of frmMain)().pnlCCNA.Visible)
     End Sub
 
-    '======================== J18 historical analysis ========================
+    '======================== historical analysis ========================
 
     <Fact>
     Public Sub HistoricalAnalysis_ShowsThisUsersPasses()
@@ -261,7 +261,7 @@ Public Class MainMenusTests
         Assert.Equal(0, CInt(main.GetType().GetField("intChartCounter", Flags).GetValue(main)))
     End Sub
 
-    '======================== J20 all notes ========================
+    '======================== all notes ========================
 
     <Fact>
     Public Sub AllNotes_OpensTheNotesReportForAllNotes()
@@ -279,10 +279,10 @@ Public Class MainMenusTests
         Assert.Equal({"There are no notes for this exam."}, Dialogs.Answer(Sub() main.AllNotesToolStripMenuItem.PerformClick()).ToArray())
     End Sub
 
-    '======================== J21 menus ========================
+    '======================== menus ========================
 
     <Fact>
-    Public Sub HelpMenu_AboutShowsTheVersions_ContactUsOpensFeedback()
+    Public Sub HelpMenu_AboutShowsTheVersions_HelpWithoutItsFileSaysSo_ContactUsOpensFeedback()
         Dim main As frmMain = OpenMain()
         DaltaTia.dAppVersion = 10.3
         Dim shown As List(Of String) = Dialogs.Answer(Sub() main.AboutToolStripMenuItem.PerformClick())
@@ -290,6 +290,10 @@ Public Class MainMenusTests
         Assert.Contains("10.3", shown(0))
         Assert.Contains(DaltaTia.APP_EXAM_DESCRIPTION, shown(0))
         Assert.Contains(DaltaTia.APP_PRODUCT_VERSION, shown(0))
+
+        ' No help file is installed: Help says so, and the exam stays open.
+        Assert.Equal({"The help file could not be opened."}, Dialogs.Answer(Sub() main.HelpToolStripMenuItem.PerformClick()).ToArray())
+        Assert.True(main.Visible)
 
         main.ContactUsToolStripMenuItem.PerformClick()
         Assert.NotNull(OpenForm(Of frmSendFeedback)())

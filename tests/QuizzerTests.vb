@@ -338,7 +338,7 @@ Public Class QuizzerTests
     End Sub
 
     <Fact>
-    Public Sub HelpMenu_AboutAndContactUs()
+    Public Sub HelpMenu_AboutContactUsAndHelpWithoutItsFile()
         OpenExam()
         DaltaTia.APP_EXAM_DESCRIPTION = "Sample Networking Essentials"
         AdaptiveSelection(1)
@@ -346,6 +346,33 @@ Public Class QuizzerTests
         Try
             Assert.Contains("Sample Networking Essentials", Dialogs.Answer(Sub() Member(f, "aboutToolStripMenuItem").PerformClick())(0))
             Assert.Equal(New List(Of String) From {"frmSendFeedback"}, Dialogs.Answer(Sub() f.ContactUsToolStripMenuItem.PerformClick()))
+            ' No help file is installed: Help and Feature Tour say so, and the exam stays open.
+            For Each item As String In {"helpToolStripMenuItem", "FeatureTourToolStripMenuItem"}
+                Assert.Equal(New List(Of String) From {"The help file could not be opened."}, Dialogs.Answer(Sub() CType(Member(f, item), ToolStripItem).PerformClick()))
+            Next
+            Assert.True(f.Visible)
+            EndQuiz(f)
+        Finally
+            CloseQuiz(f)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub QuestionPage_TakesTheFocusWhenClicked_ItsKeysChooseAndMove()
+        OpenExam()
+        AdaptiveSelection(1, 8)
+        Dim f As frmQuizzer = OpenQuiz(DaltaTia.ExamModes.Adaptive)
+        Try
+            f.chkFeedBackPNL.Checked = False
+            Invoke(f, "chkFeedBackPNL_Click", f.chkFeedBackPNL, EventArgs.Empty)
+            Dim flags As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
+            GetType(Control).GetMethod("OnMouseDown", flags).Invoke(f.HTMLUI_Questions.Controls.OfType(Of Label).First(), New Object() {New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)})
+            Assert.True(f.HTMLUI_Questions.Focused)
+            For Each key As Keys In {Keys.B, Keys.N Or Keys.Alt}
+                GetType(Control).GetMethod("OnKeyUp", flags).Invoke(f.HTMLUI_Questions, New Object() {New KeyEventArgs(key)})
+            Next
+            Assert.Equal(8, DaltaTia.intQuestCode)
+            Assert.Equal("B|W", Answer("User_Selection_Adaptive", 1))
             EndQuiz(f)
         Finally
             CloseQuiz(f)

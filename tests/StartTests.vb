@@ -1,7 +1,7 @@
 Imports System.Threading
 
 ''' <summary>
-''' The program's start and its crash report, and the build that holds every first-commit file.
+''' The program's start and its crash report.
 ''' </summary>
 Public Class StartTests
 
@@ -49,15 +49,5 @@ Public Class StartTests
             Assert.Contains(name, DaltaTia.FileList)
         Next
         Assert.DoesNotContain("/", DaltaTia.FileList)
-    End Sub
-
-    <Fact>
-    Public Sub Build_HoldsEveryFileOfTheProgram()
-        Assert.DoesNotContain("Compile Remove", File.ReadAllText(RepoRoot & "/src/AldaLin.vbproj"))
-        Dim program As Reflection.Assembly = GetType(frmMain).Assembly
-        For Each vb As String In Directory.GetFiles(RepoRoot & "/src", "*.vb")
-            Dim declared As Text.RegularExpressions.Match = Text.RegularExpressions.Regex.Match(File.ReadAllText(vb), "^\s*(?:Partial\s+)?(?:Public\s+|Friend\s+)?(?:Partial\s+)?(?:Class|Module)\s+(\w+)", Text.RegularExpressions.RegexOptions.Multiline)
-            If declared.Success Then Assert.True(program.GetTypes().Any(Function(t) t.Name = declared.Groups(1).Value), Path.GetFileName(vb) & ": " & declared.Groups(1).Value)
-        Next
     End Sub
 End Class

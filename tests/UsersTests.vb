@@ -123,7 +123,7 @@ Public Class UsersTests
     End Sub
 
     <Fact>
-    Public Sub J2_AddUser_WithAndWithoutPassword_StoresThemAndOpensTheExamList()
+    Public Sub AddUser_WithAndWithoutPassword_StoresThemAndOpensTheExamList()
         OpenUsers()
         Assert.False(users.lblUser_1.Visible)
         Assert.Empty(Dialogs.Answer(Sub() AddUser("ann")))
@@ -134,7 +134,7 @@ Public Class UsersTests
     End Sub
 
     <Fact>
-    Public Sub J2_AddUser_EmptyFieldOrTakenNameOrUnmatchedPassword_IsRefused()
+    Public Sub AddUser_EmptyFieldOrTakenNameOrUnmatchedPassword_IsRefused()
         OpenUsers()
         Dialogs.Answer(Sub() AddUser("ann"))
         Assert.Equal(New List(Of String) From {"Must enter Username"}, Dialogs.Answer(Sub() AddUser("")))
@@ -145,7 +145,7 @@ Public Class UsersTests
     End Sub
 
     <Fact>
-    Public Sub J3_LogIn_AsksAndChecksThePassword_ThenListsEachExamWithItsLock()
+    Public Sub LogIn_AsksAndChecksThePassword_ThenListsEachExamWithItsLock()
         AddLockedExam()
         Sql("INSERT INTO User_RegData(User_FirstName,User_LastName,User_Name,User_Password,User_RequirePassword) VALUES('Bob','Ray','bob','pw1',1)")
         OpenUsers()
@@ -161,7 +161,7 @@ Public Class UsersTests
     End Sub
 
     <Fact>
-    Public Sub J4_EditUser_SavesTheChangedFields()
+    Public Sub EditUser_SavesTheChangedFields()
         Sql("INSERT INTO User_RegData(User_FirstName,User_LastName,User_Name,User_Password) VALUES('Ann','Lee','ann','')")
         OpenUsers()
         Dialogs.Answer(Sub() users.btnUserEdit1.PerformClick())
@@ -177,7 +177,7 @@ Public Class UsersTests
     End Sub
 
     <Fact>
-    Public Sub J5_DeleteUser_WhenConfirmed_RemovesTheUserAndTheirRows()
+    Public Sub DeleteUser_WhenConfirmed_RemovesTheUserAndTheirRows()
         Sql("INSERT INTO User_RegData(User_FirstName,User_LastName,User_Name,User_Password) VALUES('Ann','Lee','ann','')")
         Sql("INSERT INTO User_RegData(User_FirstName,User_LastName,User_Name,User_Password) VALUES('Bob','Ray','bob','')")
         Sql("INSERT INTO Pretest_History(User_ID,ProductID,CatCode,CatScore,TotalScore) VALUES(1,'S9-101',1,50,50)")
@@ -192,7 +192,7 @@ Public Class UsersTests
     End Sub
 
     <Fact>
-    Public Sub J6_Paging_MovesThroughUsersAndExams()
+    Public Sub Paging_MovesThroughUsersAndExams()
         For i As Integer = 1 To 10
             Sql("INSERT INTO User_RegData(User_FirstName,User_LastName,User_Name,User_Password) VALUES('U','" & i & "','u" & i & "','')")
         Next
@@ -229,7 +229,7 @@ Public Class UsersTests
     End Sub
 
     <Fact>
-    Public Sub J7_LaunchUnlockedExam_OpensFrmMainWithTheExamsGlobalsAndTheSampleNotice()
+    Public Sub LaunchUnlockedExam_OpensFrmMainWithTheExamsGlobalsAndTheSampleNotice()
         Sql("INSERT INTO User_RegData(User_FirstName,User_LastName,User_Name,User_Password) VALUES('Ann','Lee','ann','')")
         OpenUsers()
         Click(users.lblUser_1)
@@ -249,7 +249,7 @@ Public Class UsersTests
     End Sub
 
     <Fact>
-    Public Sub J8_ActivateLockedExam_KeyIsRefusedAndTheExamStaysLocked()
+    Public Sub ActivateLockedExam_KeyIsRefusedAndTheExamStaysLocked()
         AddLockedExam()
         Sql("INSERT INTO User_RegData(User_FirstName,User_LastName,User_Name,User_Password) VALUES('Ann','Lee','ann','')")
         OpenUsers()
@@ -273,14 +273,14 @@ Public Class UsersTests
     End Sub
 
     <Fact>
-    Public Sub J9_NewerEngineOnTheServer_OpensFrmEngineUpdate()
+    Public Sub NewerEngineOnTheServer_OpensFrmEngineUpdate()
         OpenUsers(Function(url) If(url.Contains("productid=03-999_10"), UpdatesAvailable & " engine 10.9", NoUpdates))
         Assert.Contains("frmEngineUpdate", Application.OpenForms.Cast(Of Form).Select(Function(f) f.GetType().Name))
         Assert.Contains(server.Requests, Function(r) r.Contains("checkversionv10.php?enginetype=CM10A&engineversion=10.8"))
     End Sub
 
     <Fact>
-    Public Sub J9_NewerExamOnTheServer_OpensFrmUpdatesInsteadOfTheExam()
+    Public Sub NewerExamOnTheServer_OpensFrmUpdatesInsteadOfTheExam()
         Sql("INSERT INTO User_RegData(User_FirstName,User_LastName,User_Name,User_Password) VALUES('Ann','Lee','ann','')")
         OpenUsers(Function(url) If(url.Contains("productid=S9-101_10"), UpdatesAvailable & " S9-101", NoUpdates))
         Assert.DoesNotContain("frmEngineUpdate", Application.OpenForms.Cast(Of Form).Select(Function(f) f.GetType().Name))
