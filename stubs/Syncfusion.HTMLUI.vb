@@ -4,7 +4,7 @@
 ' Plain: the control keeps the HTML it is given (Text reads it back), shows the text of the page
 ' with the tags stripped, offers each <a href> as a clickable link that raises LinkClicked with
 ' the href as Path, and places each control bound with CustomControlBase at its element's place
-' in document order. No styles, images or tables are drawn.
+' in document order; a click on the page gives it the focus. No styles, images or tables are drawn.
 Imports System.ComponentModel
 Imports System.Drawing.Printing
 Imports System.IO
