@@ -1,7 +1,7 @@
 ' Stand-in for AquaControls, the round dial gauge (AquaGauge) that the quiz uses as its exam
 ' countdown. Written from what the program sets on it. Plain: a dial with the scale's divisions,
-' a needle at Value between MinValue and MaxValue, the DialText, and the lblTime label in its
-' lower half that the quiz writes the remaining time into.
+' a needle at Value between MinValue and MaxValue, the DialText, and the lblTime label on its
+' upper part, above the hub, that the quiz writes the remaining time into.
 Imports System.Drawing.Drawing2D
 
 Namespace AquaControls
@@ -120,7 +120,7 @@ Namespace AquaControls
             If lblTime Is Nothing Then Exit Sub
             Dim w As Integer = Math.Max(20, Width \ 2)
             lblTime.Size = New Size(w, Math.Max(14, Height \ 8))
-            lblTime.Location = New Point((Width - w) \ 2, Height * 2 \ 3)
+            lblTime.Location = New Point((Width - w) \ 2, Height \ 3)
         End Sub
 
         Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
