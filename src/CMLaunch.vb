@@ -13,7 +13,8 @@ Module CMLaunch
         Try
             AddHandler Application.ApplicationExit, AddressOf APP_CLOSED
             Application.Run(New frmBase)
-        Catch
+        Catch ex As Exception
+            MessageBox.Show(ex.ToString)
             Application.Exit()
         End Try
     End Sub
