@@ -692,14 +692,15 @@ Module DaltaTia
         End If
     End Function
     ''' <summary>
-    ''' CreateSubKey creates the key when it is missing and opens it for writing under
-    ''' HKEY_LOCAL_MACHINE. A missing value returns the default True, which comes back as the text
+    ''' OpenSubKey opens the key read-only under HKEY_LOCAL_MACHINE. A missing key or value
+    ''' returns the default True, which comes back as the text
     ''' "True".
     ''' </summary>
     Friend Function GetHKLMRegValue(ByVal strKey As String, ByVal strDataName As String) As String
         Dim regKey As Microsoft.Win32.RegistryKey
         Dim regScroll As String
-        regKey = Microsoft.Win32.Registry.LocalMachine.CreateSubKey(strKey)
+        regKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey(strKey)
+        If regKey Is Nothing Then Return CStr(True)
         regScroll = regKey.GetValue(strDataName, True)
         regKey.Close()
         Return regScroll
@@ -1078,6 +1079,7 @@ Module DaltaTia
             APP_EXAM_TOTAL_QUESTIONS += CInt(Math.Round(dblHalf))
             dblHalf = 0
         Loop
+        drCatQ.Close()
 
         Return APP_EXAM_TOTAL_QUESTIONS
     End Function
@@ -1257,10 +1259,12 @@ Module DaltaTia
                     QueryFunctionString(strSql, APP_DALTATIA_STRING, "NonQuery")
 
                 End While
+                drAC.Close()
             Loop While drACI.Read
         Else
             ' Otherwise, each category except the xxxSIM ones gives its first questions in reader
             ' order, not a random pick.
+            drACI.Close()
             strSql = "SELECT Qc_Catcode, Qc_Perc_Of_Questions FROM Qe_Category WHERE Qc_Perc_Of_Questions <> 0 AND Qc_Cat_Desc NOT LIKE '%xxxSIM%'"
             drACI = GetReader(APP_CONNECTION_STRING, strSql)
             While drACI.Read
@@ -1283,6 +1287,7 @@ Module DaltaTia
                          "VALUES(" & intCurrentUserID & "," & drACI("Qc_Catcode") & "," & drAC("Qq_QuestCode") & "," & RandomNumber(1, 6) & ",'','')"
                     QueryFunctionString(strSql, APP_DALTATIA_STRING, "NonQuery")
                 Next
+                drAC.Close()
             End While
         End If
         drACI.Close()
@@ -1319,6 +1324,7 @@ Module DaltaTia
         ' This first query only checks that some category exists; the pick uses the reader opened
         ' below.
         If drACI.Read Then
+            drACI.Close()
             strSql = "SELECT Qc_Catcode, Qc_Perc_Of_Questions FROM Qe_Category WHERE Qc_Perc_Of_Questions <> 0 AND Qc_Cat_Desc NOT LIKE '%xxxSIM%'"
             drACI = GetReader(APP_CONNECTION_STRING, strSql)
             While drACI.Read
@@ -1981,6 +1987,7 @@ Module DaltaTia
                                 img = Bitmap.FromFile(strImagePath)
                                 imgHeight += (img.Height * 15) + 50
                                 strContent = ("<br><img src ='" & strImagePath & "' height=" & img.Height & " width=" & img.Width & "><br>")
+                                img.Dispose()
                             Catch Ex As Exception
                                 If strImagePath.IndexOf("Images\") <> -1 Then
                                     strImagePath = strImagePath.Replace("Images\", "")
@@ -2097,9 +2104,9 @@ Module DaltaTia
     ''' </summary>
     Public Function GetAllAnswersForNoteInterTree(ByVal intQCode As Integer, ByVal CorrectAnswer As Boolean) As String
         Dim strAllQuestions As String = ""
+        Dim drVTree As OleDb.OleDbDataReader = Nothing
+        Dim drVAns As OleDb.OleDbDataReader = Nothing
         Try
-            Dim drVTree As OleDb.OleDbDataReader
-            Dim drVAns As OleDb.OleDbDataReader
             Dim iLevelCount As Integer
 
             drVTree = GetReaderOleDb(APP_CONNECTION_STRING, "SELECT * FROM Qe_TreeQuestion WHERE Qt_QuestCode = " & intQCode)
@@ -2138,10 +2145,13 @@ Module DaltaTia
                         drVAns.Close()
                     End If
                 Loop
+                drVTree.Close()
             End If
             strAllQuestions += "</td></tr></table>"
         Catch ex As Exception
             strAllQuestions = ""
+            DisposeReader(drVTree)
+            DisposeReader(drVAns)
         End Try
         Return strAllQuestions
     End Function
@@ -2171,6 +2181,7 @@ Module DaltaTia
             Do While dr.Read
                 strAllAnswers += dr(2) & "<br>"
             Loop
+            dr.Close()
             strAllAnswers += "</td></tr></table>"
         Catch ex As Exception
             strAllAnswers = ""
