@@ -60,6 +60,7 @@ Public Class FormFreezer
         If FreezeCount > 0 Then Exit Sub
 
         TargetForm.Controls.Remove(PictureBox)
+        PictureBox.Image.Dispose()
         PictureBox.Dispose()
         PictureBox = Nothing
     End Sub
