@@ -6,9 +6,9 @@ Public Class XtraHistAnalysis
 
     Private Sub XtraHistAnalysis_BeforePrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles Me.BeforePrint
         Dim chartcounter As Short
+        Dim objRdr As IDataReader = Nothing
         Try
             Dim strQuery As String
-            Dim objRdr As IDataReader
             Dim intPassResults As Short
 
             Dim currenttime As Date = Date.Now
@@ -25,6 +25,7 @@ Public Class XtraHistAnalysis
             lblTitle.Text = DaltaTia.APP_EXAM_DESCRIPTION
             lblName.Text = "User Name: " & CStr(objRdr.Item("User_FirstName")) & " " & CStr(objRdr.Item("User_LastName"))
             lblDate.Text = "Date: " & CStr(currenttime)
+            objRdr.Close()
 
 
             lblCurrentPass.Text = " " & CStr(DaltaTia.intCurrentPass)
@@ -35,13 +36,19 @@ Public Class XtraHistAnalysis
             lblTotalNumber.Text = " " & CStr(DaltaTia.QueryFunctionInt32("SELECT Count(*) FROM Adaptive_Priority WHERE User_ID=" & DaltaTia.intCurrentUserID & " AND ProductID='" & DaltaTia.APP_PRODUCT_ID & "'", DaltaTia.APP_DALTATIA_STRING, "Scalar"))
 
             ' Rounded to a whole percent, e.g. 7 of 20 gives 35. The counts are read back from the
-            ' label text, which parses despite the leading space. A total of zero makes CInt
-            ' throw, and the catch skips every later step.
-            lblPercentCorrect.Text = " " & CStr(CInt((CInt(lblNumberCorrect.Text) / CInt(lblTotalNumber.Text)) * 100)) & "%"
-            lblPercentIncorrect.Text = " " & CStr(CInt((CInt(lblNumberIncorrect.Text) / CInt(lblTotalNumber.Text)) * 100)) & "%"
-            ' Taken as the remainder so the three shown percentages add up to 100, e.g. 33 and 33
-            ' leave 34.
-            lblPercentUnanswered.Text = " " & CStr(100 - CInt(CDbl(lblPercentCorrect.Text.Replace("%", "")) + CInt(lblPercentIncorrect.Text.Replace("%", "")))) & "%"
+            ' label text, which parses despite the leading space. A total of zero shows every
+            ' percentage as 0.
+            If CInt(lblTotalNumber.Text) = 0 Then
+                lblPercentCorrect.Text = " 0%"
+                lblPercentIncorrect.Text = " 0%"
+                lblPercentUnanswered.Text = " 0%"
+            Else
+                lblPercentCorrect.Text = " " & CStr(CInt((CInt(lblNumberCorrect.Text) / CInt(lblTotalNumber.Text)) * 100)) & "%"
+                lblPercentIncorrect.Text = " " & CStr(CInt((CInt(lblNumberIncorrect.Text) / CInt(lblTotalNumber.Text)) * 100)) & "%"
+                ' Taken as the remainder so the three shown percentages add up to 100, e.g. 33 and 33
+                ' leave 34.
+                lblPercentUnanswered.Text = " " & CStr(100 - CInt(CDbl(lblPercentCorrect.Text.Replace("%", "")) + CInt(lblPercentIncorrect.Text.Replace("%", "")))) & "%"
+            End If
 
 
             strQuery = "SELECT Pass_Score FROM Adaptive_Pass_History WHERE User_ID=" & DaltaTia.intCurrentUserID & " AND ProductID='" & DaltaTia.APP_PRODUCT_ID & "' ORDER BY CurrentPass DESC"
@@ -71,6 +78,8 @@ Public Class XtraHistAnalysis
             ' categories.
             Simulated_Results_By_ChapterTableAdapter.Fill(DaltaTiaDataSet_HistAnal1.Simulated_Results_By_Chapter)
         Catch ex As Exception
+        Finally
+            If objRdr IsNot Nothing AndAlso Not objRdr.IsClosed Then objRdr.Close()
         End Try
 
     End Sub

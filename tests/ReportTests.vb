@@ -160,12 +160,12 @@ Public Class ReportTests
     End Sub
 
     <Fact>
-    Public Sub XtraHistAnalysis_WithoutAnsweredQuestions_StopsBeforeThePercentages()
+    Public Sub XtraHistAnalysis_WithoutAnsweredQuestions_ShowsZeroPercentages()
         OpenExam()
         Using r As New XtraHistAnalysis
             Dialogs.Answer(Sub() r.ShowPreviewDialog())
             Assert.Equal(" 0", r.lblTotalNumber.Text)
-            Assert.DoesNotContain("%", r.lblPercentCorrect.Text)
+            Assert.Equal({" 0%", " 0%", " 0%"}, {r.lblPercentCorrect.Text, r.lblPercentIncorrect.Text, r.lblPercentUnanswered.Text})
             Assert.Equal(0, r.DaltaTiaDataSet_HistAnal1.Simulated_Results_By_Chapter.Count)
         End Using
     End Sub
