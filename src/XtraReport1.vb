@@ -558,6 +558,8 @@ Public Class XtraReport1
         chartScore.Series(0).Points().Clear()
         chartScore.Series(0).Points().Add(New SeriesPoint("Pass 1", intScore))
         chartScore.Series(0).Label.Text = CStr(intScore) & "%"
+        chartScore.Series(1).Points().Clear()
+        chartScore.Series(1).Points().Add(New SeriesPoint("Pass 1", 100 - intScore))
 
         ' Fill runs after GradeByChapter, so the per-chapter rows bound to the detail band and
         ' both charts are read only once that call has returned. ClearBeforeFill drops rows

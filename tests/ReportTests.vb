@@ -118,7 +118,7 @@ Public Class ReportTests
             Assert.Equal("Passing Score: 70%", r.lblPassing.Text)
             Assert.Equal("User Name: Ann Lee", r.lblName.Text)
             Assert.Equal("Simulated Exam Number 1", r.lblExamName.Text)
-            Assert.Equal("Pass 1=33", Point(r.chartScore, 0))
+            Assert.Equal({"Pass 1=33", "Pass 1=67"}, {Point(r.chartScore, 0), Point(r.chartScore, 1)})
             Assert.Equal(3, r.DaltaTia_Sim_Dataset.Simulated_Results_By_Chapter.Count)
             Assert.Contains("1 ) IP Addressing", r.PreviewText)
             Assert.Contains("3 ) Authentication", r.PreviewText)
