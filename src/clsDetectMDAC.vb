@@ -22,7 +22,7 @@ Class clsDetectMDAC
                     .StartInfo.CreateNoWindow = False
                 End With
 
-                Process.Start(APP_DATA_PATH & "\EngineFiles\Components\MDAC_TYP.exe")
+                prcs.Start()
                 ' Process.Start does not wait, so the application closes while the installer
                 ' is still running.
                 Application.Exit()
@@ -35,7 +35,7 @@ Class clsDetectMDAC
 
             ' Versions below 2.6 (for example "2.5") start the installer. Versions of 2.6 or
             ' higher continue normally.
-            If CDbl(strVer) < 2.6 Then
+            If Double.Parse(strVer, System.Globalization.CultureInfo.InvariantCulture) < 2.6 Then
                 If MessageBox.Show("DaltaTia will now install MDAC version 2.8") = DialogResult.OK Then
                     Dim prcs As New Process
 
@@ -46,7 +46,7 @@ Class clsDetectMDAC
                         .StartInfo.CreateNoWindow = False
                     End With
 
-                    Process.Start(APP_DATA_PATH & "\EngineFiles\Components\MDAC_TYP.exe")
+                    prcs.Start()
                     Application.Exit()
                 End If
             End If
