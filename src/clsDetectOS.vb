@@ -19,7 +19,7 @@
                         Case 0
                             OS = "Windows 95"
                         Case 10
-                            If .Version.Revision.ToString = "2222A" Then
+                            If .Version.Build = 2222 Then
                                 OS = "Windows 98 Sec0nd Edition"
                             Else
                                 OS = "Windows 98"
