@@ -27,7 +27,7 @@ Public Class clsGetNetVersion
 #End Region
 #Region "1.1"
         '1.1
-        regkey = Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\NET Framework Setup\NDP\v1.1.4322", True)
+        regkey = Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\NET Framework Setup\NDP\v1.1.4322", False)
 
         ' A missing subkey gives Nothing, which counts as not installed.
         If Not IsNothing(regkey) Then
@@ -47,7 +47,7 @@ Public Class clsGetNetVersion
 #End Region
 #Region "2.0"
         '2.0
-        regkey = Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\NET Framework Setup\NDP\v2.0.50727", True)
+        regkey = Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\NET Framework Setup\NDP\v2.0.50727", False)
 
         If Not IsNothing(regkey) Then
             is20Installed = True
@@ -64,7 +64,7 @@ Public Class clsGetNetVersion
 #End Region
 #Region "3.0"
         '3.0
-        regkey = Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\NET Framework Setup\NDP\v3.0\Setup", True)
+        regkey = Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\NET Framework Setup\NDP\v3.0\Setup", False)
 
         ' Unlike 1.1 and 2.0, the 3.0 check opens the Setup subkey.
         If Not IsNothing(regkey) Then
