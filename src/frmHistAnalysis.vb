@@ -38,6 +38,7 @@ Public Class frmHistAnalysis
 		str = str.Replace("[FName]", CStr(reader("User_FirstName")))
 		str = str.Replace("[LName]", CStr(reader("User_LastName")))
 		str = str.Replace("[Username]", CStr(reader("User_Name")))
+		reader.Close()
 		str = str.Replace("[ProductName]", APP_EXAM_DESCRIPTION)
 		str = str.Replace("[Date]", currentTime.ToShortDateString)
 		' The id here is the key PreRenderDocument looks up to place chartHistByPass inside the
@@ -73,9 +74,9 @@ Public Class frmHistAnalysis
 			End If
 
 
-			' Any zero unanswered share, including the zero-total case, becomes 100. With a zero
+			' A zero total sets the unanswered share to 100. With a zero
 			' total this gives the full-stacked bar a nonzero sum, so it draws as all unanswered.
-			If notanswered = 0 Then
+			If notanswered = 0 AndAlso CInt(reader("TotalAdaptive")) = 0 Then
 				notanswered = 100
 			End If
 
@@ -117,6 +118,7 @@ Public Class frmHistAnalysis
 					Me.chartHistByPass.Series.Item(8).Label.Text = notanswered & "%"
 					Dim chartTitle1 As New DevExpress.XtraCharts.ChartTitle
 					chartTitle1.Text = "hewllo"
+					chartTitle1.Visible = False
 					Me.chartHistByPass.Titles.Add(chartTitle1)
 			End Select
 
@@ -167,6 +169,7 @@ Public Class frmHistAnalysis
 			strText = strText & "<li>" & catDesc & "<img src='" & imgPath & "' alt='" & catChartSumText & "' border=0> </li>"
 			counter = counter + 1
 		Loop
+		catReader.Close()
 		If strText.Length = 0 Then
 			Return "NO DATA"
 		Else
@@ -242,6 +245,7 @@ Public Class frmHistAnalysis
 			Me.ToolTipController1.InitialDelay = 5000
 			' Specify the time period required to reshow the tooltip if the user switches to another tooltip receiver.
 			Me.ToolTipController1.ReshowDelay = 1000
+			Me.ToolTipController1.Active = True
 
 			' Show the tooltip in the required position.
 			Me.ToolTipController1.ShowHint(args, System.Windows.Forms.Control.MousePosition)
@@ -255,7 +259,7 @@ Public Class frmHistAnalysis
 
 	''' <summary>
 	''' Returns seven strings for the first matching history row of the pass. A TotalAdaptive of 0
-	''' gives Infinity or NaN from the division, which CInt rejects with OverflowException.
+	''' skips the division and gives percentages of 0.
 	''' </summary>
 	Public Function ShowPassSummary(ByVal intPass As String) As String()
 		Application.DoEvents()
@@ -268,9 +272,11 @@ Public Class frmHistAnalysis
 		drSummary = GetReader(APP_DALTATIA_STRING, strSumQuery)
 
 		If drSummary.Read() Then
-			intCorrect = CInt(CInt(drSummary("Pass_Correct")) / CInt(drSummary("TotalAdaptive")) * 100)	' calculate the rate of correctness
-			intWrong = CInt(CInt(drSummary("Pass_Wrong")) / CInt(drSummary("TotalAdaptive")) * 100)	' calculate the rate of incorrectness
-			intNotAnswered = CInt(CInt(drSummary("Pass_NoAnswer")) / CInt(drSummary("TotalAdaptive")) * 100)	' calculate the rate of unanswered
+			If CInt(drSummary("TotalAdaptive")) > 0 Then
+				intCorrect = CInt(CInt(drSummary("Pass_Correct")) / CInt(drSummary("TotalAdaptive")) * 100)	' calculate the rate of correctness
+				intWrong = CInt(CInt(drSummary("Pass_Wrong")) / CInt(drSummary("TotalAdaptive")) * 100)	' calculate the rate of incorrectness
+				intNotAnswered = CInt(CInt(drSummary("Pass_NoAnswer")) / CInt(drSummary("TotalAdaptive")) * 100)	' calculate the rate of unanswered
+			End If
 
 			' ReDim with upper bound 6 gives the seven slots the tooltip reads.
 			ReDim strSummary(6)
@@ -288,11 +294,11 @@ Public Class frmHistAnalysis
 			ReDim strSummary(6)
 			strSummary(0) = "0"
 			strSummary(1) = "0"
-			strSummary(2) = CStr(drSummary("TotalAdaptive"))
-			strSummary(3) = CStr(drSummary("TotalAdaptive"))
+			strSummary(2) = "0"
+			strSummary(3) = "0"
 			strSummary(4) = "0"
-			strSummary(5) = CStr(drSummary("TotalAdaptive"))
-			strSummary(6) = CStr(drSummary("TotalAdaptive"))
+			strSummary(5) = "0"
+			strSummary(6) = "0"
 			drSummary.Close()
 			Return strSummary
 		End If

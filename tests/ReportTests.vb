@@ -31,8 +31,8 @@ Public Class ReportTests
             f.Show()
             Application.DoEvents()
             Assert.Equal({"Pass 1=78", "Pass 1=11", "Pass 1=11"}, {Point(f.chartHistByPass, 6), Point(f.chartHistByPass, 7), Point(f.chartHistByPass, 8)})
-            ' Pass 2 has no unanswered share, which the chart draws as 100.
-            Assert.Equal({"Pass 2=50", "Pass 2=50", "Pass 2=100"}, {Point(f.chartHistByPass, 3), Point(f.chartHistByPass, 4), Point(f.chartHistByPass, 5)})
+            ' Pass 2 has no unanswered share, so its unanswered bar is 0.
+            Assert.Equal({"Pass 2=50", "Pass 2=50", "Pass 2=0"}, {Point(f.chartHistByPass, 3), Point(f.chartHistByPass, 4), Point(f.chartHistByPass, 5)})
             Dim page As String = f.HtmluiControl1.Document.Text
             Assert.Contains("Sample Networking Essentials", page)
             Assert.Contains("Ann Lee (ann)", page)
