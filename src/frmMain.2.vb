@@ -60,7 +60,7 @@ Partial Public Class frmMain
     If result1 > 0 Then blnHasPretestAssessment = True Else blnHasPretestAssessment = False
 
     Dim fileEntries As String = APP_DATA_PATH & "\Data\" & APP_EXAM_NAME & "\Simulations\SimulationSet.xml"
-    If System.IO.File.Exists(fileEntries) Then blnHasSimExercises = True
+    If System.IO.File.Exists(fileEntries) Then blnHasSimExercises = True Else blnHasSimExercises = False
 
         ' These three exam names always get the CCNA panel and the exercises button, whether or
         ' not SimulationSet.xml exists.
