@@ -101,6 +101,7 @@ Partial Public Class frmMain
         ' Create the new dataset that pulls the categories the user checked from the User_Selection_Pretest Table
         strSQLstatement = "SELECT CatCode FROM User_Selection_Pretest WHERE User_ID=" & intCurrentUserID & " GROUP BY CatCode ORDER BY CatCode ASC"
         dReader = GetReader(APP_DALTATIA_STRING, strSQLstatement)
+        TotalSum = 0
 
         ' Loop through each record to get data to calculate for scores
         While dReader.Read
@@ -160,6 +161,7 @@ Partial Public Class frmMain
         ' See if there are any records
         If dReader.Read Then
             strSQLstatement = "SELECT CatScore FROM Pretest_History WHERE User_ID=" & intCurrentUserID & " AND ProductID='" & APP_PRODUCT_ID & "' ORDER BY CatCode ASC"
+            dReader.Close()
             dReader = GetReader(APP_DALTATIA_STRING, strSQLstatement)
 
             ' Loop through the available categories
@@ -281,7 +283,7 @@ Partial Public Class frmMain
             htmlui_Pretest.Refresh()
             PD = New Syncfusion.Windows.Forms.HTMLUI.HTMLUIPrintDocument(htmlui_Pretest.Document)
         End If
-        ' TotalSum is reset here, not in GradePretest, so the next grading starts its count from
+        ' TotalSum is reset here and at the start of GradePretest, so the next grading starts its count from
         ' 0. The reset runs even when no report was built.
         TotalSum = 0
     End Sub
@@ -324,8 +326,10 @@ Partial Public Class frmMain
                     System.Windows.Forms.Application.DoEvents()
                     QueCount = QueCount + 1
                 End While
+                dReader2.Close()
                 System.Windows.Forms.Application.DoEvents()
             Loop While dReader.Read
+            dReader.Close()
         Else
 
             strSQLstatement = "SELECT Qc_Perc_Of_Questions FROM Qe_Category WHERE Qc_Perc_Of_Questions" & " <> 0 AND Qc_Cat_Desc NOT LIKE '%xxxSIM%'"
@@ -337,6 +341,7 @@ Partial Public Class frmMain
                 ' 15, 15 adds 8 (from 7.5), 25 adds 12 (from 12.5).
                 QueCount = QueCount + CInt(CInt(dReader("Qc_Perc_Of_Questions")) / 2)
             End While
+            dReader.Close()
         End If
 
         lblPretestCount.Text = QueCount
@@ -390,9 +395,9 @@ Partial Public Class frmMain
 
                     categoryNode = exTree_Adaptive.Nodes(0).Nodes(intCatCount).Nodes(intChapterCount)
                     If categoryNode.Checked Then
-                        If strWHERE.Length > 0 Then strWHERE = strWHERE & " OR "
                         ' Categories whose tag contains "-" are left out of the filter.
                         If CType(catChild.Tag, String).IndexOf("-") = -1 Then
+                            If strWHERE.Length > 0 Then strWHERE = strWHERE & " OR "
                             ' A checked chapter also pulls in the category's questions with
                             ' chapter code 0. The chapter code is the tag with its first two
                             ' characters dropped.
@@ -410,8 +415,8 @@ Partial Public Class frmMain
             Else
                 'If there are no chapters at all.
                 If catChild.Checked Then
-                    If strWHERE.Length > 0 Then strWHERE = strWHERE & " OR "
                     If CType(catChild.Tag, String).IndexOf("-") = -1 Then
+                        If strWHERE.Length > 0 Then strWHERE = strWHERE & " OR "
                         strWHERE = strWHERE & "Qq_CatCode=" &
                         CType(catChild.Tag, Integer) &
                         " AND Qq_ChapterCode=0"
