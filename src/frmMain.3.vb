@@ -354,6 +354,7 @@ Partial Public Class frmMain
         PPD.Document = PD
         PPD.WindowState = FormWindowState.Maximized
         PPD.ShowDialog()
+        PPD.Dispose()
     End Sub
 
 #End Region

@@ -58,7 +58,11 @@ Partial Public Class frmMain
 
         Dim srInfo As New IO.StreamReader(APP_DATA_PATH & "\EngineFiles\HTML\simulated_exam_form_template.html")
 
-        strHTML = srInfo.ReadToEnd()
+        Try
+            strHTML = srInfo.ReadToEnd()
+        Finally
+            srInfo.Close()
+        End Try
 
         ' Create folder for this user's charts if one doesn't exist already
         ' If user's previous charts folder exists, delete it
@@ -82,6 +86,7 @@ Partial Public Class frmMain
                     "AND ProductID='" & APP_PRODUCT_ID & "'"
 
         drSimRecords = GetReader(APP_DALTATIA_STRING, SQLstring)
+        Try
 
         ' Chart numbers start at 1 on every load and follow the order the reader returns rows,
         ' since the query has no ORDER BY.
@@ -109,7 +114,9 @@ Partial Public Class frmMain
         ' themselves stay. With no history rows the block becomes empty.
         strHTML = strHTML.Replace(strFormHTML, strSimExamNodes)
 
-        drSimRecords.Close()
+        Finally
+            drSimRecords.Close()
+        End Try
 
         srInfo.Close()
 
@@ -152,7 +159,8 @@ Partial Public Class frmMain
             strSQL = "SELECT TotalSimQuestions " & _
                      "FROM Simulated_Pass_History " & _
                      "WHERE User_ID=" & intCurrentUserID & " " & _
-                     "AND ProductID='" & APP_PRODUCT_ID & "'"
+                     "AND ProductID='" & APP_PRODUCT_ID & "' " & _
+                     "AND ID=" & intID
 
             TotalQuestionsAnswered = QueryFunctionInt32(strSQL, APP_DALTATIA_STRING, "Scalar")
 
@@ -244,6 +252,7 @@ Partial Public Class frmMain
 
         ' Show the printdialog box.
         PPV.ShowDialog()
+        PPV.Dispose()
 
         ' ShowDialog is modal, so the on-screen page is restored only after the preview closes.
         htmlui_SimulatedResults.LoadFromString(strReturnSimExamPrint)

@@ -689,6 +689,7 @@ Partial Public Class frmQuizzer
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Print", MessageBoxButtons.OK, MessageBoxIcon.Information)
         End Try
+        dlgPrint.Dispose()
     End Sub
 
     Private Sub helpToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles helpToolStripMenuItem.Click, FeatureTourToolStripMenuItem.Click

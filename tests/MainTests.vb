@@ -280,6 +280,12 @@ Public Class MainTests
         Assert.Equal("100", Sql("SELECT CatScore FROM Simulated_Pass_History WHERE User_ID=1"))
         Assert.Equal("Your Score: 100%", score.Text)
         Assert.Equal(Color.Green, score.ForeColor)
+
+        ' A later exam of another length is charted by its own number of questions.
+        Sql("INSERT INTO Simulated_Pass_History (ExamNumber,ProductID,User_ID,CatCode,Correct,Wrong,NoAnswer,CatScore,TotalSimQuestions) VALUES(2,'S9-101',1,4,5,5,0,50,10)")
+        OpenMain(DaltaTia.ExamModes.Home, True)
+        Dim chart As DevExpress.XtraCharts.ChartControl = Field(Of DevExpress.XtraCharts.ChartControl)("chartHistByChapter")
+        Assert.Equal({"50", "50", "0"}, {0, 1, 2}.Select(Function(i) chart.Series(i).Points(0).Values(0).ToString()).ToArray())
     End Sub
 
     <Fact>
