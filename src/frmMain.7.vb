@@ -82,6 +82,8 @@ Partial Public Class frmMain
 
         End While
 
+        myReader.Close()
+
         'CORRECT
         ChartControl1.Series(0).Points.Clear()
         chartControl1.Series(0).Points.Add(New SeriesPoint("Pass " & intCurrentPass, New Double() {intChartCounter}))
@@ -553,10 +555,12 @@ Partial Public Class frmMain
                                     "Are you sure you would like to continue?", "Notice", MessageBoxButtons.YesNo, _
                                     MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button2) = _
                                Windows.Forms.DialogResult.No Then
+                myReader.Close()
                 btnBegin.Enabled = True
                 Return
             End If
         End If
+        myReader.Close()
 
         frmLoadingFakeExam = New frmLoading
         ' The loading form is shown before the slow work, and the DoEvents below lets it paint.
