@@ -420,6 +420,7 @@ Partial Public Class frmMain
             ' Sleep blocks the UI thread for 1.5 seconds while the control is disabled, so repeat
             ' clicks are not acted on during that pause.
             Thread.Sleep(1500)
+            Application.DoEvents()
             htmlui_Pretest.Enabled = True
         Catch ex As Exception
             ' Any failure to start the link shows this same message, whatever the cause.
@@ -537,6 +538,7 @@ Partial Public Class frmMain
                 Process.Start(sFilePath.Substring(1))
                 Application.DoEvents()
             Catch
+                MessageBox.Show("This link could not be opened.")
             End Try
         End If
 
