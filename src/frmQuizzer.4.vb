@@ -41,7 +41,7 @@ Partial Public Class frmQuizzer
         SetButtonPositions()
 
         If APP_CURRENT_TEST_MODE = ExamModes.Pretest Then
-            intQuestTotal = QueryFunctionInt32("SELECT COUNT(*) FROM USER_SELECTION_PRETEST", APP_DALTATIA_STRING, "Scalar")
+            intQuestTotal = QueryFunctionInt32("SELECT COUNT(*) FROM USER_SELECTION_PRETEST WHERE User_ID=" & intCurrentUserID, APP_DALTATIA_STRING, "Scalar")
             HideTopButtons()
             btnShowAnswer.Visible = False
             btnMark.Visible = False
@@ -462,7 +462,14 @@ Partial Public Class frmQuizzer
         ' Visible boxes are joined with "|", so two empty boxes give "|", not "". Only a single
         ' visible empty box, or none visible, is graded "N".
         If UserAnswer.Length = 0 Then
-            UpdateGradePretest("", "", "N")
+            Select Case DaltaTia.APP_CURRENT_TEST_MODE
+                Case DaltaTia.ExamModes.Pretest
+                    UpdateGradePretest("", "", "N")
+                Case DaltaTia.ExamModes.Adaptive
+                    UpdateGradeAdaptive("", "", "N")
+                Case DaltaTia.ExamModes.Simulated
+                    UpdateGradeSimulated("", "", "N")
+            End Select
             Exit Sub
         End If
 
@@ -642,6 +649,7 @@ Partial Public Class frmQuizzer
             intQuestCode = rdData("QuestionID")
             lblQID.Text = intQuestCode
         End If
+        rdData.Close()
 
         'Determine question type
         rdData = GetReader(APP_CONNECTION_STRING, "SELECT Qq_TypeCode, Qq_InteractiveCode FROM Qe_QuestionsHead Where Qq_QuestCode =" & intQuestCode)
@@ -656,9 +664,10 @@ Partial Public Class frmQuizzer
                     If rdData("Qq_InteractiveCode") = 1 Then
                         DaltaTia.intCurQuestionType = DaltaTia.QuestionType.Interactive
                         intQQType = 1
-                        ' This reassigns rdData while the outer loop still reads from it. The
+                        ' This closes the outer reader and reassigns rdData. The
                         ' outer Do While then reads this drained reader and ends after the first
                         ' question row. The same happens in the other cases.
+                        rdData.Close()
                         rdData = GetReader(APP_CONNECTION_STRING, "SELECT Qq_Quest_Desc FROM Qe_QuestionsHead Where Qq_QuestCode =" & intQuestCode)
                         Do While rdData.Read
                             sQSection = rdData("Qq_Quest_Desc")
@@ -669,6 +678,7 @@ Partial Public Class frmQuizzer
                     Else
                         DaltaTia.intCurQuestionType = DaltaTia.QuestionType.Interactive
                         intQQType = 2
+                        rdData.Close()
                         rdData = GetReader(APP_CONNECTION_STRING, "SELECT Qq_Quest_Desc FROM Qe_QuestionsHead Where Qq_QuestCode =" & intQuestCode)
                         Do While rdData.Read
                             sQSection = rdData("Qq_Quest_Desc")
@@ -678,6 +688,7 @@ Partial Public Class frmQuizzer
                     End If
 
                 Case 1
+                    rdData.Close()
                     rdData = GetReader(APP_CONNECTION_STRING, "SELECT Qq_Quest_Desc FROM Qe_QuestionsHead Where Qq_QuestCode =" & intQuestCode)
                     Do While rdData.Read
                         sQSection = rdData("Qq_Quest_Desc")
@@ -693,6 +704,7 @@ Partial Public Class frmQuizzer
 
 
                 Case 3
+                    rdData.Close()
                     rdData = GetReader(APP_CONNECTION_STRING, "SELECT Qq_Quest_Desc FROM Qe_QuestionsHead Where Qq_QuestCode =" & intQuestCode)
                     Do While rdData.Read
                         sQSection = rdData("Qq_Quest_Desc")
@@ -704,6 +716,7 @@ Partial Public Class frmQuizzer
 
                 Case 2
 
+                    rdData.Close()
                     rdData = GetReader(APP_CONNECTION_STRING, "SELECT Qq_Quest_Desc FROM Qe_QuestionsHead Where Qq_QuestCode =" & intQuestCode)
                     Do While rdData.Read
                         sQSection = rdData("Qq_Quest_Desc")
