@@ -71,7 +71,7 @@ Partial Public Class frmQuizzer
             Case ExamModes.Simulated
                 dr = GetReader(APP_DALTATIA_STRING, "SELECT SelectedAnswers FROM User_Selection_Simulated WHERE QuestionID = " & CInt(lblQID.Text) & " AND User_ID=" & intCurrentUserID)
             Case Else
-                dr = DBNull.Value
+                Exit Sub
         End Select
         ' If several rows match, the last non-null value wins. A null value leaves the method at
         ' once with nothing ticked.
@@ -161,19 +161,19 @@ Partial Public Class frmQuizzer
         Dim strChosenSql As String = Replace(strChosen, "'", "''")
         If strTreeAnsCode.Length > 0 Then
             If strTreeAnsCode = "N" Then
-                QueryFunctionString("UPDATE User_Selection_Pretest SET SelectedAnswers = '" & strChosenSql & "', AnswerCode = 'N'  WHERE QuestionID = " & intQuestCode, DaltaTia.APP_DALTATIA_STRING, "NonQuery")
+                QueryFunctionString("UPDATE User_Selection_Pretest SET SelectedAnswers = '" & strChosenSql & "', AnswerCode = 'N'  WHERE QuestionID = " & intQuestCode & " AND User_ID=" & intCurrentUserID, DaltaTia.APP_DALTATIA_STRING, "NonQuery")
             ElseIf strTreeAnsCode = "C" Then
-                QueryFunctionString("UPDATE User_Selection_Pretest SET SelectedAnswers = '" & strChosenSql & "', AnswerCode = 'C'  WHERE QuestionID = " & intQuestCode, DaltaTia.APP_DALTATIA_STRING, "NonQuery")
+                QueryFunctionString("UPDATE User_Selection_Pretest SET SelectedAnswers = '" & strChosenSql & "', AnswerCode = 'C'  WHERE QuestionID = " & intQuestCode & " AND User_ID=" & intCurrentUserID, DaltaTia.APP_DALTATIA_STRING, "NonQuery")
             ElseIf strTreeAnsCode = "W" Then
-                QueryFunctionString("UPDATE User_Selection_Pretest SET SelectedAnswers = '" & strChosenSql & "', AnswerCode = 'W'  WHERE QuestionID = " & intQuestCode, DaltaTia.APP_DALTATIA_STRING, "NonQuery")
+                QueryFunctionString("UPDATE User_Selection_Pretest SET SelectedAnswers = '" & strChosenSql & "', AnswerCode = 'W'  WHERE QuestionID = " & intQuestCode & " AND User_ID=" & intCurrentUserID, DaltaTia.APP_DALTATIA_STRING, "NonQuery")
             End If
         ElseIf strChosen.Length = 0 Then
             bFeedBackStop = False
-            QueryFunctionString("UPDATE User_Selection_Pretest SET SelectedAnswers = '" & strChosenSql & "', AnswerCode = 'N'  WHERE QuestionID = " & intQuestCode, DaltaTia.APP_DALTATIA_STRING, "NonQuery")
+            QueryFunctionString("UPDATE User_Selection_Pretest SET SelectedAnswers = '" & strChosenSql & "', AnswerCode = 'N'  WHERE QuestionID = " & intQuestCode & " AND User_ID=" & intCurrentUserID, DaltaTia.APP_DALTATIA_STRING, "NonQuery")
         ElseIf strChosen = strCorrect Then
-            QueryFunctionString("UPDATE User_Selection_Pretest SET SelectedAnswers = '" & strChosenSql & "', AnswerCode = 'C'  WHERE QuestionID = " & intQuestCode, DaltaTia.APP_DALTATIA_STRING, "NonQuery")
+            QueryFunctionString("UPDATE User_Selection_Pretest SET SelectedAnswers = '" & strChosenSql & "', AnswerCode = 'C'  WHERE QuestionID = " & intQuestCode & " AND User_ID=" & intCurrentUserID, DaltaTia.APP_DALTATIA_STRING, "NonQuery")
         Else
-            QueryFunctionString("UPDATE User_Selection_Pretest SET SelectedAnswers = '" & strChosenSql & "', AnswerCode = 'W'  WHERE QuestionID = " & intQuestCode, DaltaTia.APP_DALTATIA_STRING, "NonQuery")
+            QueryFunctionString("UPDATE User_Selection_Pretest SET SelectedAnswers = '" & strChosenSql & "', AnswerCode = 'W'  WHERE QuestionID = " & intQuestCode & " AND User_ID=" & intCurrentUserID, DaltaTia.APP_DALTATIA_STRING, "NonQuery")
         End If
     End Sub
 
@@ -243,18 +243,18 @@ Partial Public Class frmQuizzer
         Dim strChosenSql As String = Replace(strChosen, "'", "''")
         If strTreeAnsCode.Length > 0 Then
             If strTreeAnsCode = "N" Then
-                QueryFunctionString("UPDATE User_Selection_Simulated SET SelectedAnswers = '" & strChosenSql & "', AnswerCode = 'N'  WHERE QuestionID = " & intQuestCode, DaltaTia.APP_DALTATIA_STRING, "NonQuery")
+                QueryFunctionString("UPDATE User_Selection_Simulated SET SelectedAnswers = '" & strChosenSql & "', AnswerCode = 'N'  WHERE QuestionID = " & intQuestCode & " AND User_ID=" & intCurrentUserID, DaltaTia.APP_DALTATIA_STRING, "NonQuery")
             ElseIf strTreeAnsCode = "C" Then
-                QueryFunctionString("UPDATE User_Selection_Simulated SET SelectedAnswers = '" & strChosenSql & "', AnswerCode = 'C'  WHERE QuestionID = " & intQuestCode, DaltaTia.APP_DALTATIA_STRING, "NonQuery")
+                QueryFunctionString("UPDATE User_Selection_Simulated SET SelectedAnswers = '" & strChosenSql & "', AnswerCode = 'C'  WHERE QuestionID = " & intQuestCode & " AND User_ID=" & intCurrentUserID, DaltaTia.APP_DALTATIA_STRING, "NonQuery")
             ElseIf strTreeAnsCode = "W" Then
-                QueryFunctionString("UPDATE User_Selection_Simulated SET SelectedAnswers = '" & strChosenSql & "', AnswerCode = 'W'  WHERE QuestionID = " & intQuestCode, DaltaTia.APP_DALTATIA_STRING, "NonQuery")
+                QueryFunctionString("UPDATE User_Selection_Simulated SET SelectedAnswers = '" & strChosenSql & "', AnswerCode = 'W'  WHERE QuestionID = " & intQuestCode & " AND User_ID=" & intCurrentUserID, DaltaTia.APP_DALTATIA_STRING, "NonQuery")
             End If
         ElseIf strChosen.Length = 0 Then
-            QueryFunctionString("UPDATE User_Selection_Simulated SET SelectedAnswers = '" & strChosenSql & "', AnswerCode = 'N'  WHERE QuestionID = " & intQuestCode, DaltaTia.APP_DALTATIA_STRING, "NonQuery")
+            QueryFunctionString("UPDATE User_Selection_Simulated SET SelectedAnswers = '" & strChosenSql & "', AnswerCode = 'N'  WHERE QuestionID = " & intQuestCode & " AND User_ID=" & intCurrentUserID, DaltaTia.APP_DALTATIA_STRING, "NonQuery")
         ElseIf strChosen = strCorrect Then
-            QueryFunctionString("UPDATE User_Selection_Simulated SET SelectedAnswers = '" & strChosenSql & "', AnswerCode = 'C'  WHERE QuestionID = " & intQuestCode, DaltaTia.APP_DALTATIA_STRING, "NonQuery")
+            QueryFunctionString("UPDATE User_Selection_Simulated SET SelectedAnswers = '" & strChosenSql & "', AnswerCode = 'C'  WHERE QuestionID = " & intQuestCode & " AND User_ID=" & intCurrentUserID, DaltaTia.APP_DALTATIA_STRING, "NonQuery")
         Else
-            QueryFunctionString("UPDATE User_Selection_Simulated SET SelectedAnswers = '" & strChosenSql & "', AnswerCode = 'W'  WHERE QuestionID = " & intQuestCode, DaltaTia.APP_DALTATIA_STRING, "NonQuery")
+            QueryFunctionString("UPDATE User_Selection_Simulated SET SelectedAnswers = '" & strChosenSql & "', AnswerCode = 'W'  WHERE QuestionID = " & intQuestCode & " AND User_ID=" & intCurrentUserID, DaltaTia.APP_DALTATIA_STRING, "NonQuery")
         End If
     End Sub
 

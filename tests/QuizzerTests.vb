@@ -421,6 +421,7 @@ Public Class QuizzerTests
     Public Sub FillIn_AlternativeAnswerIsRightInSimulatedExam()
         OpenExam()
         Sql("INSERT INTO User_Selection_Simulated(User_ID,SeqID,QuestionID,CatCode,ChapterCode,ExamNumber,SelectedAnswers,AnswerCode) VALUES(1,1,11,3,3,1,'','')")
+        Sql("INSERT INTO User_Selection_Simulated(User_ID,SeqID,QuestionID,CatCode,ChapterCode,ExamNumber,SelectedAnswers,AnswerCode) VALUES(2,1,11,3,3,1,'udp 53','W')")
         DaltaTia.intQuestTotal = 1
         DaltaTia.bTimeAllottedMts = "30"
         Dim f As frmQuizzer = OpenQuiz(DaltaTia.ExamModes.Simulated)
@@ -431,5 +432,7 @@ Public Class QuizzerTests
             CloseQuiz(f)
         End Try
         Assert.Equal("tcp 443|C", Answer("User_Selection_Simulated", 11))
+        ' Another user's answer to the same question stays as it was.
+        Assert.Equal(New List(Of String) From {"udp 53|W"}, Rows("SELECT SelectedAnswers, AnswerCode FROM User_Selection_Simulated WHERE User_ID=2"))
     End Sub
 End Class
