@@ -584,7 +584,7 @@ Partial Public Class frmQuizzer
             Select Case strButton
                 Case "Next"
                     If Not imageStream Is Nothing Then
-                        bmpImage = New Bitmap(imageStream)
+                        bmpImage = frmUsers.LoadDetachedBitmap(imageStream)
                         btnNext.Image = bmpImage
                         imageStream.Close()
 
@@ -592,7 +592,7 @@ Partial Public Class frmQuizzer
                 Case "Previous"
 
                     If Not imageStream Is Nothing Then
-                        bmpImage = New Bitmap(imageStream)
+                        bmpImage = frmUsers.LoadDetachedBitmap(imageStream)
                         btnPrevious.Image = bmpImage
                         imageStream.Close()
                     End If

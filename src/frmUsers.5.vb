@@ -163,8 +163,8 @@ Partial Public Class frmUsers
     End Sub
 
     Private Sub btnExam_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExam.Click
-        btnExam.Enabled = False
         If intCurrentUserID = 0 Then Exit Sub
+        btnExam.Enabled = False
         ChangeGraphics("users-off.png", "btnUser")
         ChangeGraphics("exams-on.png", "btnExam")
         pnlExam.Visible = True
@@ -271,62 +271,62 @@ Partial Public Class frmUsers
         Select Case strButton
             Case "btnUser"
                 If Not s_bm Is Nothing Then
-                    bm = New Bitmap(s_bm)
+                    bm = LoadDetachedBitmap(s_bm)
                     btnUser.Image = bm
                     s_bm.Close()
                 End If
             Case "btnExam"
                 If Not s_bm Is Nothing Then
-                    bm = New Bitmap(s_bm)
+                    bm = LoadDetachedBitmap(s_bm)
                     btnExam.Image = bm
                     s_bm.Close()
                 End If
             Case "btnExamUnlock1"
                 If Not s_bm Is Nothing Then
-                    bm = New Bitmap(s_bm)
+                    bm = LoadDetachedBitmap(s_bm)
                     btnExamUnlock1.Image = bm
                     s_bm.Close()
                 End If
             Case "btnExamUnlock2"
                 If Not s_bm Is Nothing Then
-                    bm = New Bitmap(s_bm)
+                    bm = LoadDetachedBitmap(s_bm)
                     btnExamUnlock2.Image = bm
                     s_bm.Close()
                 End If
             Case "btnExamUnlock3"
                 If Not s_bm Is Nothing Then
-                    bm = New Bitmap(s_bm)
+                    bm = LoadDetachedBitmap(s_bm)
                     btnExamUnlock3.Image = bm
                     s_bm.Close()
                 End If
             Case "btnExamUnlock4"
 
                 If Not s_bm Is Nothing Then
-                    bm = New Bitmap(s_bm)
+                    bm = LoadDetachedBitmap(s_bm)
                     btnExamUnlock4.Image = bm
                     s_bm.Close()
                 End If
             Case "btnExamUnlock5"
                 If Not s_bm Is Nothing Then
-                    bm = New Bitmap(s_bm)
+                    bm = LoadDetachedBitmap(s_bm)
                     btnExamUnlock5.Image = bm
                     s_bm.Close()
                 End If
             Case "btnExamUnlock6"
                 If Not s_bm Is Nothing Then
-                    bm = New Bitmap(s_bm)
+                    bm = LoadDetachedBitmap(s_bm)
                     btnExamUnlock6.Image = bm
                     s_bm.Close()
                 End If
             Case "btnExamUnlock7"
                 If Not s_bm Is Nothing Then
-                    bm = New Bitmap(s_bm)
+                    bm = LoadDetachedBitmap(s_bm)
                     btnExamUnlock7.Image = bm
                     s_bm.Close()
                 End If
             Case "btnExamUnlock8"
                 If Not s_bm Is Nothing Then
-                    bm = New Bitmap(s_bm)
+                    bm = LoadDetachedBitmap(s_bm)
                     btnExamUnlock8.Image = bm
                     s_bm.Close()
                 End If
@@ -334,6 +334,12 @@ Partial Public Class frmUsers
         End Select
 
     End Sub
+
+    Friend Shared Function LoadDetachedBitmap(ByVal s As Stream) As Bitmap
+        Using tmp As New Bitmap(s)
+            Return New Bitmap(tmp)
+        End Using
+    End Function
 
     Public Sub ShowUserIcons(ByVal intPos As Integer)
         Select Case intPos
@@ -579,6 +585,9 @@ Partial Public Class frmUsers
             responseStream.Close()
 
         Catch ex As Exception        'unable to connect
+            If bManualMode Then
+                MessageBox.Show("Unable to check for updates: " & ex.Message, "MelleVio DaltaTia", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            End If
             Exit Function
         End Try
 

@@ -151,6 +151,11 @@ Public Class UsersTests
         OpenUsers()
         Assert.Equal(New List(Of String) From {"Incorrect password"}, TypingPassword("nope", Sub() Click(users.lblUser_1)))
         Assert.False(users.pnlExam.Visible)
+        ' With no user chosen the exam tab does nothing and stays usable.
+        Click(users.btnUser)
+        Click(users.btnExam)
+        Assert.False(users.pnlExam.Visible)
+        Assert.True(users.btnExam.Enabled)
         Assert.Empty(TypingPassword("pw1", Sub() users.btnUserNext1.PerformClick()))
         Assert.True(users.pnlExam.Visible)
         Assert.Equal(1, DaltaTia.intCurrentUserID)
