@@ -19,11 +19,16 @@ Partial Public Class frmUsers
         sUpdateStr = "http://update.mellevio.example/checkversionv10.php?enginetype=" & DaltaTia.APP_ENGINE_TYPE.Trim & "&engineversion=" & DaltaTia.dAppVersion & "&productid=" & DaltaTia.APP_PRODUCT_ID & "_10&productversion=" & DaltaTia.APP_PRODUCT_VERSION
         Try
             Dim request As System.Net.HttpWebRequest = System.Net.HttpWebRequest.Create(sUpdateStr)
-            Dim response As System.Net.HttpWebResponse = request.GetResponse
-            Dim sr As StreamReader = New StreamReader(response.GetResponseStream())
-            DaltaTia.Page = sr.ReadToEnd
-            sr.Close()
+            Using response As System.Net.HttpWebResponse = request.GetResponse
+                Using sr As StreamReader = New StreamReader(response.GetResponseStream())
+                    DaltaTia.Page = sr.ReadToEnd
+                    sr.Close()
+                End Using
+            End Using
         Catch ex As Exception
+            If bManualMode = True Then
+                MessageBox.Show("Unable to check for updates: " & ex.Message, "MelleVio DaltaTia", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            End If
             Exit Function
         End Try
 
