@@ -81,6 +81,7 @@ Partial Public Class frmUsers
         rsEdit = GetReader(APP_DALTATIA_STRING, "SELECT * FROM User_RegData WHERE User_ID=" & intCurrentUserID)
 
         'Populate the textboxes with the current user's data stored in the User_RegData table. Check to see if password required and display accordingly.
+        Try
         If rsEdit.Read Then
             txtUserName.Text = rsEdit("User_Name")
             txtFirstName.Text = rsEdit("User_FirstName")
@@ -96,7 +97,9 @@ Partial Public Class frmUsers
                 chkReqPass.Checked = False
             End If
         End If
-        rsEdit.Close()
+        Finally
+            rsEdit.Close()
+        End Try
 
         'Displays the Add/Edit control
         pnlAddUsers.Visible = True
