@@ -118,8 +118,6 @@ Partial Public Class frmMain
             drSimRecords.Close()
         End Try
 
-        srInfo.Close()
-
         ' Send HTML string to UI
         htmlui_SimulatedResults.LoadFromString(strHTML)
 

@@ -22,7 +22,6 @@ Partial Public Class frmUsers
             Using response As System.Net.HttpWebResponse = request.GetResponse
                 Using sr As StreamReader = New StreamReader(response.GetResponseStream())
                     DaltaTia.Page = sr.ReadToEnd
-                    sr.Close()
                 End Using
             End Using
         Catch ex As Exception
