@@ -243,7 +243,8 @@ Partial Public Class frmMain
   End Sub
 
   ''' <summary>
-  ''' Adds one View menu item per link caption, in Ql_SerNo order. Items are appended on every call.
+  ''' Adds one View menu item per link caption, in Ql_SerNo order, after All Notes. The links of an
+  ''' earlier call are removed first.
   ''' </summary>
   Private Sub PopulateUserLinks()
     Dim dbItem As IDataReader
@@ -268,6 +269,8 @@ Partial Public Class frmMain
     strSQL = "SELECT Ql_LinkCaption FROM Qe_UserLinks ORDER BY Ql_SerNo"
     dbItem = GetReader(APP_CONNECTION_STRING, strSQL)
 
+    Me.ViewMenuStrip.Items.Clear()
+    Me.ViewMenuStrip.Items.Add(Me.AllNotesToolStripMenuItem)
     While dbItem.Read = True
       Me.ViewMenuStrip.Items.Add(dbItem("Ql_LinkCaption"), b)
     End While

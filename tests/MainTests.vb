@@ -308,6 +308,8 @@ Public Class MainTests
         Assert.Contains("No history found", main.htmlui_SimulatedResults.Text)
         Assert.Contains("No Pretest Assessment Found", main.htmlui_Pretest.Text)
         Assert.False(Field(Of Control)("btnPrintHistAnal").Visible)
+        ' The rebuild lists the View menu's links once.
+        Assert.Equal({"All Notes", "Study Guide Website", "Addressing Scenario"}, main.ViewMenuStrip.Items.Cast(Of ToolStripItem).Select(Function(i) i.Text).ToArray())
     End Sub
 
 End Class
