@@ -107,7 +107,7 @@ Partial Public Class frmMain
                             ' gives 12. A tag with no "-" yields the whole tag, since IndexOf
                             ' returns -1 and Substring(0) is the full string.
                             enumChapterCode = CType(strChapFilter.Substring(strChapFilter.IndexOf("-") + 1), Integer)
-                            strSQL = "SELECT QuestionID FROM Adaptive_Priority WHERE ChapterCode=" & CType(enumChapterCode, Int16) & " AND User_ID=" & intCurrentUserID & " AND Priority =1 ORDER BY SortingFix"
+                            strSQL = "SELECT QuestionID FROM Adaptive_Priority WHERE ChapterCode=" & CType(enumChapterCode, Int16) & " AND User_ID=" & intCurrentUserID & " AND ProductID='" & APP_PRODUCT_ID & "' AND Priority =1 ORDER BY SortingFix"
                             rstAdaptiveSelect = GetReader(APP_DALTATIA_STRING, strSQL)
                             ''Need to get Question from the master database and write them into the User_Selection Adaptive;
                             Do While rstAdaptiveSelect.Read
@@ -117,7 +117,7 @@ Partial Public Class frmMain
                             Loop
                             rstAdaptiveSelect.Close()
 
-                            strSQL = "SELECT QuestionID FROM Adaptive_Priority WHERE ChapterCode=" & CType(enumChapterCode, Int16) & " AND User_ID=" & intCurrentUserID & " AND Priority =2 ORDER BY SortingFix"
+                            strSQL = "SELECT QuestionID FROM Adaptive_Priority WHERE ChapterCode=" & CType(enumChapterCode, Int16) & " AND User_ID=" & intCurrentUserID & " AND ProductID='" & APP_PRODUCT_ID & "' AND Priority =2 ORDER BY SortingFix"
                             rstAdaptiveSelect = GetReader(APP_DALTATIA_STRING, strSQL)
                             ''Need to get Question from the master database and write them into the User_Selection Adaptive;
                             Do While rstAdaptiveSelect.Read
@@ -127,7 +127,7 @@ Partial Public Class frmMain
                             Loop
                             rstAdaptiveSelect.Close()
 
-                            strSQL = "SELECT QuestionID FROM Adaptive_Priority WHERE ChapterCode=" & CType(enumChapterCode, Int16) & " AND User_ID=" & intCurrentUserID & " AND Priority =3 ORDER BY SortingFix"
+                            strSQL = "SELECT QuestionID FROM Adaptive_Priority WHERE ChapterCode=" & CType(enumChapterCode, Int16) & " AND User_ID=" & intCurrentUserID & " AND ProductID='" & APP_PRODUCT_ID & "' AND Priority =3 ORDER BY SortingFix"
                             rstAdaptiveSelect = GetReader(APP_DALTATIA_STRING, strSQL)
                             ''Need to get Question from the master database and write them into the User_Selection Adaptive;
                             Do While rstAdaptiveSelect.Read

@@ -135,6 +135,8 @@ Public Class MainTests
     Public Sub Adaptive_UncheckedChapter_StaysOutOfTheDrill()
         OpenMain(DaltaTia.ExamModes.Adaptive)
         main.exTree_Adaptive.Nodes(0).Nodes(0).Nodes(0).Checked = False   ' The OSI Model: 1, 2 and 3
+        ' Another exam's question under the same chapter code stays out of this exam's drill.
+        Sql("INSERT INTO Adaptive_Priority (User_ID,ProductID,QuestionID,CatCode,ChapterCode,Priority,SortingFix) VALUES(1,'S9-802',101,5,2,1,'1-101')")
         Handler("exTree_Adaptive_Click")
         Assert.Equal("5", main.lblAdaptiveCount.Text)
         Dialogs.Answer(Sub() Handler("btnBeginAdaptive_Click"))
