@@ -213,6 +213,7 @@ Public Class frmRouter
             arAnswers(1) = CType(rdr("NextPrompt"), String)
 
         End If
+        rdr.Close()
         Return arAnswers
 
     End Function
