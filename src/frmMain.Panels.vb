@@ -86,47 +86,47 @@ Partial Public Class frmMain
 
         'CORRECT
         ChartControl1.Series(0).Points.Clear()
-        chartControl1.Series(0).Points.Add(New SeriesPoint("Pass " & intCurrentPass, New Double() {intChartCounter}))
+        chartControl1.Series(0).Points.Add(New SeriesPoint("Pass 1", New Double() {intChartCounter}))
         chartControl1.Series(0).Label.Text = intCorrectAdaptiveQuestions & "%"
 
         'WRONG
         ChartControl1.Series(1).Points.Clear()
-        chartControl1.Series(1).Points.Add(New SeriesPoint("Pass " & intCurrentPass, New Double() {intChartCounter}))
+        chartControl1.Series(1).Points.Add(New SeriesPoint("Pass 1", New Double() {intChartCounter}))
         chartControl1.Series(1).Label.Text = intWrongAdaptiveQuestions & "%"
 
         'INCOMPLETE
         ChartControl1.Series(2).Points.Clear()
-        chartControl1.Series(2).Points.Add(New SeriesPoint("Pass " & intCurrentPass, New Double() {intChartCounter}))
+        chartControl1.Series(2).Points.Add(New SeriesPoint("Pass 1", New Double() {intChartCounter}))
         chartControl1.Series(2).Label.Text = intNotAnsweredAdaptiveQuestions & "%"
 
         'CORRECT
         ChartControl1.Series(3).Points.Clear()
-        chartControl1.Series(3).Points.Add(New SeriesPoint("Pass " & intCurrentPass, New Double() {intChartCounter}))
+        chartControl1.Series(3).Points.Add(New SeriesPoint("Pass 2", New Double() {intChartCounter}))
         chartControl1.Series(3).Label.Text = intCorrectAdaptiveQuestions & "%"
 
         'WRONG
         ChartControl1.Series(4).Points.Clear()
-        chartControl1.Series(4).Points.Add(New SeriesPoint("Pass " & intCurrentPass, New Double() {intChartCounter}))
+        chartControl1.Series(4).Points.Add(New SeriesPoint("Pass 2", New Double() {intChartCounter}))
         chartControl1.Series(4).Label.Text = intWrongAdaptiveQuestions & "%"
 
         'INCOMPLETE
         ChartControl1.Series(5).Points.Clear()
-        chartControl1.Series(5).Points.Add(New SeriesPoint("Pass " & intCurrentPass, New Double() {intChartCounter}))
+        chartControl1.Series(5).Points.Add(New SeriesPoint("Pass 2", New Double() {intChartCounter}))
         chartControl1.Series(5).Label.Text = intNotAnsweredAdaptiveQuestions & "%"
 
         'CORRECT
         ChartControl1.Series(6).Points.Clear()
-        ChartControl1.Series(6).Points.Add(New SeriesPoint("Pass " & intCurrentPass, New Double() {intChartCounter}))
+        ChartControl1.Series(6).Points.Add(New SeriesPoint("Pass 3", New Double() {intChartCounter}))
         ChartControl1.Series(6).Label.Text = intCorrectAdaptiveQuestions & "%"
 
         'WRONG
         ChartControl1.Series(7).Points.Clear()
-        ChartControl1.Series(7).Points.Add(New SeriesPoint("Pass " & intCurrentPass, New Double() {intChartCounter}))
+        ChartControl1.Series(7).Points.Add(New SeriesPoint("Pass 3", New Double() {intChartCounter}))
         ChartControl1.Series(7).Label.Text = intWrongAdaptiveQuestions & "%"
 
         'INCOMPLETE
         ChartControl1.Series(8).Points.Clear()
-        ChartControl1.Series(8).Points.Add(New SeriesPoint("Pass " & intCurrentPass, New Double() {intChartCounter}))
+        ChartControl1.Series(8).Points.Add(New SeriesPoint("Pass 3", New Double() {intChartCounter}))
         ChartControl1.Series(8).Label.Text = intNotAnsweredAdaptiveQuestions & "%"
     End Sub
 
