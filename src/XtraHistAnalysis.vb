@@ -78,6 +78,7 @@ Public Class XtraHistAnalysis
             ' categories.
             Simulated_Results_By_ChapterTableAdapter.Fill(DaltaTiaDataSet_HistAnal1.Simulated_Results_By_Chapter)
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         Finally
             If objRdr IsNot Nothing AndAlso Not objRdr.IsClosed Then objRdr.Close()
         End Try
